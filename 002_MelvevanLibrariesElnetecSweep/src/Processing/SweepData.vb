@@ -1,0 +1,4 @@
+Namespace Processing
+Partial Class SweepData
+End Class
+End Namespace
