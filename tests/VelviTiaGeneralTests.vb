@@ -56,7 +56,8 @@ Public Class VelviTiaGeneralTests
             Assert.Contains("Build ", oVersion.Text)
             Assert.Contains(" by ", oVersion.Text)
             DirectCast(oAbout.Controls.Find("Button1", True).Single(), Button).PerformClick()
-            Assert.False(oAbout.Visible)
+            Application.DoEvents()
+            Assert.True(oAbout.IsDisposed)
         End Using
     End Sub
 End Class
