@@ -130,7 +130,16 @@ Namespace ComponentFactory.Krypton.Toolkit
 
     Public Class KryptonPanel
         Inherits Panel
+        Implements System.ComponentModel.ISupportInitialize
         Private m_ePanelBackStyle As PaletteBackStyle = PaletteBackStyle.PanelClient
+
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+            Me.SuspendLayout()
+        End Sub
+
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+            Me.ResumeLayout()
+        End Sub
 
         Public Sub New()
             MyBase.New()

@@ -33,7 +33,7 @@ Namespace System.Drawing.PieChart
 
         Public Sub New()
             MyBase.New()
-            SetStyle(ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw Or ControlStyles.AllPaintingInWmPaint, True)
+            SetStyle(ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.SupportsTransparentBackColor, True)
         End Sub
 
         Public Property InitialAngle As Single

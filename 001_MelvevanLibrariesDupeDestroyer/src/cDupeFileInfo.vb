@@ -157,8 +157,9 @@ Public Class cDupeFileInfo
         sSystemPath = Environment.GetFolderPath(Environment.SpecialFolder.System)
 
         ' True for a path containing the system folder or a file with the System attribute.
-        ' Contains is a case-sensitive match.
-        bIsSystem = (m_sFullName.Contains(sSystemPath)) Or ((m_faAttr And FileAttributes.System) = FileAttributes.System)
+        ' Contains is a case-sensitive match. Where there is no system folder (Mono on Linux gives ""),
+        ' only the attribute counts.
+        bIsSystem = (sSystemPath <> "" AndAlso m_sFullName.Contains(sSystemPath)) Or ((m_faAttr And FileAttributes.System) = FileAttributes.System)
 
         Return bIsSystem
     End Function

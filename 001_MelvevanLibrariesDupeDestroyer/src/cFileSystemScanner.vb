@@ -1,6 +1,7 @@
 Imports System.Threading
 Imports System.IO
 
+Namespace Global.Melvevan.Libraries.VelviTia
 Public Class cFileSystemScanner
 #Region "Fields"
     Private m_bAbort As Boolean
@@ -271,3 +272,4 @@ Public Class cFileSystemScanner
 #End Region
 
 End Class
+End Namespace

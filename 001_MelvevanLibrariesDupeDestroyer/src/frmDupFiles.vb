@@ -206,6 +206,8 @@ Public Class frmDupFiles
                 Case 2
                     m_oModel = New DupeModel(cFileComparer.eComparisonMethod.Image)
                 Case 3
+                    m_oModel = New DupeModel(cFileComparer.eComparisonMethod.FileNameAndSize)
+                Case 4
                     m_oModel = New DupeModel(cFileComparer.eComparisonMethod.FileNameAndContents)
             End Select
 

@@ -116,9 +116,9 @@ Namespace Global.Melvevan.Controls
         ''' <summary>
         ''' A right click selects the node first, so its context menu acts on that folder.
         ''' </summary>
-        Protected Overrides Sub OnNodeMouseClick(ByVal e As TreeNodeMouseClickEventArgs)
-            If e.Button = MouseButtons.Right Then Me.SelectedNode = e.Node
-            MyBase.OnNodeMouseClick(e)
+        Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+            If e.Button = MouseButtons.Right AndAlso Not IsNothing(Me.GetNodeAt(e.Location)) Then Me.SelectedNode = Me.GetNodeAt(e.Location)
+            MyBase.OnMouseDown(e)
         End Sub
     End Class
 End Namespace

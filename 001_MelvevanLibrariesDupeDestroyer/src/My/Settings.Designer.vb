@@ -101,8 +101,12 @@ Namespace My
             End Set
         End Property
 
+        ' Upgrade reloads the settings, which raises SettingsLoaded again before ShouldUpgrade is cleared.
+        Private Shared upgrading As Boolean
+
         Private Sub MySettings_SettingsLoaded(ByVal sender As Object, ByVal e As System.Configuration.SettingsLoadedEventArgs) Handles Me.SettingsLoaded
-            If (ShouldUpgrade) Then
+            If (ShouldUpgrade) AndAlso Not upgrading Then
+                upgrading = True
                 Upgrade()
                 ShouldUpgrade = False
             End If

@@ -1,0 +1,210 @@
+Imports Melvevan.Controls.ShellFolder
+Imports Melvevan.Libraries.DupeDestroyer
+
+''' <summary>Jobs 1-7: the DupeDestroyer wizard, driven through its own form.</summary>
+Public Class DupeDestroyerTests
+    Private ReadOnly m_sOriginals As String
+    Private ReadOnly m_sCopies As String
+
+    ''' <summary>
+    ''' Originals: same.txt "hello", img.png. Copies: same.txt "hello", renamed.txt "hello", other/same.txt
+    ''' "world" (same name and size), longer/same.txt (same name, other size), img_copy.png, img2.png (another picture).
+    ''' </summary>
+    Public Sub New()
+        Dim sRoot As String = NewFolder("dupes_")
+        m_sOriginals = Directory.CreateDirectory(Path.Combine(sRoot, "a")).FullName
+        m_sCopies = Directory.CreateDirectory(Path.Combine(sRoot, "b")).FullName
+        WriteFile(m_sOriginals, "same.txt", "hello")
+        WriteFile(m_sCopies, "same.txt", "hello")
+        WriteFile(m_sCopies, "renamed.txt", "hello")
+        WriteFile(m_sCopies, "other/same.txt", "world")
+        WriteFile(m_sCopies, "longer/same.txt", "longer text")
+        StubsTests.DrawPicture(Path.Combine(m_sOriginals, "img.png"), False)
+        File.Copy(Path.Combine(m_sOriginals, "img.png"), Path.Combine(m_sCopies, "img_copy.png"))
+        StubsTests.DrawPicture(Path.Combine(m_sCopies, "img2.png"), True)
+    End Sub
+
+    Private Shared Function OpenWizard() As frmDupFiles
+        Dim oForm As New frmDupFiles
+        Dim lstNags As List(Of String) = WithDialogs(Sub(f) f.Close(), Sub() oForm.Show())
+        Assert.Equal({"Unlicensed DupeDestroyer"}, lstNags)
+        Return oForm
+    End Function
+
+    ''' <summary>Right-clicks the folder in the tree (reached from the file-system root) and picks Add.</summary>
+    Private Shared Sub AddFolder(ByVal oForm As frmDupFiles, ByVal sFolder As String)
+        Dim oNode As TreeNode = oForm.tve.Nodes(0).Nodes.Cast(Of TreeNode).Single(Function(n) CType(n.Tag, CShItem).Path = "/")
+        Dim sPath As String = ""
+        For Each sPart As String In sFolder.Trim("/"c).Split("/"c)
+            sPath &= "/" & sPart
+            oNode.Expand()
+            oNode = oNode.Nodes.Find(sPath, False).Single
+        Next
+        oForm.tve.SelectedNode = oNode
+        RightClick(oForm.tve)
+        Assert.True(oForm.cmnuAdd.Enabled)
+        oForm.cmnuAdd.PerformClick()
+        oForm.cmsPaths.Close()
+    End Sub
+
+    Private Function ScanWith(ByVal iMethod As Integer) As frmDupFiles
+        Dim oForm As frmDupFiles = OpenWizard()
+        oForm.btnNext.PerformClick()
+        Assert.Equal("Select Folders and Scan Options", oForm.klblHeader.Text)
+        AddFolder(oForm, m_sCopies)
+        AddFolder(oForm, m_sOriginals)
+        oForm.cboMethod.SelectedIndex = iMethod
+        oForm.btnNext.PerformClick()
+        PumpUntil(Function() oForm.klblHeader.Text = "Duplicate Scan Results")
+        Return oForm
+    End Function
+
+    <Fact>
+    Public Sub Start_NagThenWelcomePageWithVersion()
+        Using oForm As frmDupFiles = OpenWizard()
+            Assert.Equal("Welcome to DupeDestroyer", oForm.klblHeader.Text)
+            Assert.Equal("DupeDestroyer by Melvevan    Copyright © Melvevan     Build 1.0.0.0", oForm.lblVersion.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PickFolders_AddMarksOriginalsReorderAndRemove()
+        Using oForm As frmDupFiles = OpenWizard()
+            oForm.btnNext.PerformClick()
+            AddFolder(oForm, m_sOriginals)
+            AddFolder(oForm, m_sCopies)
+            Assert.Equal({"(Originals) a", "b"}, oForm.lvInclusions.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+            oForm.lvInclusions.Items(1).Selected = True
+            oForm.cmdUp.PerformClick()
+            Assert.Equal({"(Originals) b", "a"}, oForm.lvInclusions.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+            oForm.lvInclusions.FocusedItem = oForm.lvInclusions.Items(1)
+            RightClick(oForm.lvInclusions)
+            oForm.cmnuRemove.PerformClick()
+            oForm.cmsPaths.Close()
+            Assert.Equal({"(Originals) b"}, oForm.lvInclusions.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+            Assert.Equal(5, oForm.cboMethod.Items.Count)
+        End Using
+    End Sub
+
+    ''' <summary>Each of the five methods finds its own duplicates (an image mode reads text files as errors).</summary>
+    <Theory>
+    <InlineData(0, 3)>
+    <InlineData(1, 3)>
+    <InlineData(2, 1)>
+    <InlineData(3, 2)>
+    <InlineData(4, 1)>
+    Public Sub Scan_EachMethodFindsItsDuplicates(ByVal iMethod As Integer, ByVal iDuplicates As Integer)
+        Using oForm As frmDupFiles = ScanWith(iMethod)
+            Assert.Equal(iDuplicates, oForm.DuplicateFiles)
+            Assert.Equal(Format(iDuplicates, "###,###,###,##0") & " Duplicates amongst " & oForm.UniqueFiles & " Unique.", oForm.txtResults.Text)
+            Assert.Equal(oForm.DuplicateFiles, oForm.tvaDupes.VisibleNodes.Sum(Function(n) CType(n.Tag, cDupeFileInfo).DuplicateCount))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Review_SelectionsShowAllAndViewWithoutSelection()
+        Using oForm As frmDupFiles = ScanWith(1)
+            Dim oMasters As List(Of cDupeFileInfo) = oForm.tvaDupes.VisibleNodes.Select(Function(n) CType(n.Tag, cDupeFileInfo)).ToList
+            Assert.Equal({"same.txt", "img.png"}.OrderBy(Function(s) s), oMasters.Select(Function(m) m.Name).OrderBy(Function(s) s))
+            Assert.All(oMasters, Sub(m) Assert.False(m.Selected))
+            Assert.All(oMasters, Sub(m) Assert.True(m.GetDuplicate(0).Selected))
+
+            oForm.cmdUnique.PerformClick()
+            oMasters = oForm.tvaDupes.VisibleNodes.Select(Function(n) CType(n.Tag, cDupeFileInfo)).ToList
+            Assert.All(oMasters, Sub(m) Assert.True(m.Selected AndAlso Not m.GetDuplicate(0).Selected))
+            oForm.cmdNone.PerformClick()
+            Assert.All(CType(oForm.tvaDupes.Model, DupeModel).ItemCache.Values, Sub(m) Assert.False(m.Selected))
+            ' Ticking a row's check box writes Selected back to its item.
+            Dim oFirst = oForm.tvaDupes.VisibleNodes.First
+            oForm.tvaDupes.SetChecked(oFirst, True)
+            Assert.True(CType(oFirst.Tag, cDupeFileInfo).Selected)
+
+            oForm.chkShowAllFiles.Checked = True
+            Assert.Equal(oForm.UniqueFiles, oForm.tvaDupes.VisibleNodes.Count)
+
+            oForm.tvaDupes.SelectedNode = Nothing
+            Assert.Equal({"Error"}, WithDialogs(Sub(f) f.Close(), Sub() oForm.cmdView.PerformClick()))
+        End Using
+    End Sub
+
+    Private Sub CleanUp(ByVal oForm As frmDupFiles, ByVal oOption As RadioButton, ByVal sTarget As String)
+        oForm.btnNext.PerformClick()
+        Assert.Equal("Clean Up Options", oForm.klblHeader.Text)
+        oOption.Checked = True
+        If oOption IsNot oForm.optQuarantine Then
+            Assert.False(oForm.btnNext.Enabled)
+            oForm.txtNewPath.Text = sTarget
+            oForm.optQuarantine.Checked = True
+            oOption.Checked = True
+            Assert.True(oForm.btnNext.Enabled)
+        End If
+        oForm.btnNext.PerformClick()
+        ' The clean-up runs inside the step to its page and ends on the final page.
+        Assert.Equal(0, oForm.pnlFinal.Parent.Controls.GetChildIndex(oForm.pnlFinal))
+        Assert.False(oForm.btnNext.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub CleanUp_CopyKeepsPathsAndCountsThenStartAgain()
+        Dim sTarget As String = NewFolder("copyto_")
+        Using oForm As frmDupFiles = ScanWith(1)
+            oForm.chkKeepPaths.Checked = True
+            CleanUp(oForm, oForm.optCopy, sTarget)
+            Assert.Equal("3", oForm.txtFilesCleaned.Text)
+            Assert.Equal("0", oForm.txtFilesErrored.Text)
+            Assert.True(File.Exists(Path.Combine(sTarget, m_sCopies.TrimStart("/"c), "renamed.txt")))
+            Assert.True(File.Exists(Path.Combine(m_sCopies, "renamed.txt")))
+            oForm.cmdAgain.PerformClick()
+            Assert.Equal("Select Folders and Scan Options", oForm.klblHeader.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CleanUp_MoveRenamesClashingNames()
+        Dim sTarget As String = NewFolder("moveto_")
+        WriteFile(sTarget, "same.txt", "already there")
+        Using oForm As frmDupFiles = ScanWith(1)
+            oForm.chkKeepPaths.Checked = False
+            CleanUp(oForm, oForm.optMove, sTarget)
+            Assert.Equal("3", oForm.txtFilesCleaned.Text)
+            Assert.Equal("hello", File.ReadAllText(Path.Combine(sTarget, "same_1.txt")))
+            Assert.False(File.Exists(Path.Combine(m_sCopies, "same.txt")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CleanUp_QuarantineMovesUnderAppData()
+        Using oForm As frmDupFiles = ScanWith(1)
+            CleanUp(oForm, oForm.optQuarantine, "")
+            Dim sQuarantine As String = oForm.lnkQPath.Text
+            Assert.Equal(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Melvevan", "DupeDestroyer", "Quarantine"), sQuarantine)
+            Assert.False(File.Exists(Path.Combine(m_sCopies, "img_copy.png")))
+            Assert.Contains(Directory.GetFiles(sQuarantine, "img_copy*.png", SearchOption.AllDirectories), Function(s) s.Contains(m_sCopies.TrimStart("/"c)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ShowLog_ListsTheFilesThatFailed()
+        Using oForm As frmDupFiles = ScanWith(2)
+            oForm.btnShowLog.PerformClick()
+            Dim oLog As frmMessges = Application.OpenForms.OfType(Of frmMessges).Single
+            Assert.Contains("Error : " & Path.Combine(m_sCopies, "renamed.txt"), oLog.txtStatus.Text)
+            oLog.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LicenceLink_StoresTheEnteredSerial()
+        Using oForm As frmDupFiles = OpenWizard()
+            Dim oLink As LinkLabel = oForm.klnkLicense
+            Dim lstTitles As List(Of String) = WithDialogs(
+                Sub(f)
+                    f.Controls.Find("txtSerial", True).Single.Text = "SERIAL-0001"
+                    CType(f.Controls.Find("btnOK", True).Single, Button).PerformClick()
+                End Sub,
+                Sub() GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oLink, {New LinkLabelLinkClickedEventArgs(oLink.Links(0))}))
+            Assert.Equal({"DupeDestroyer Licence"}, lstTitles)
+            Assert.Equal("SERIAL-0001", Global.Melvevan.Libraries.DupeDestroyer.My.MySettings.Default.SerialNumber)
+        End Using
+    End Sub
+End Class
