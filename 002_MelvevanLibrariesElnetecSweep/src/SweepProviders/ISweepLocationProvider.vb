@@ -1,4 +1,4 @@
-Namespace SweepProviders
+Namespace Global.Melvevan.Libraries.VelviTia.Interfaces.ElnetecSweep
 Public Interface ISweepLocationProvider
     ReadOnly Property DisplayName() As String
     ReadOnly Property Description() As String
