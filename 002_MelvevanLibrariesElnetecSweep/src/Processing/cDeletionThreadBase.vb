@@ -17,7 +17,7 @@ Namespace Processing
             m_sDestinationPath = sDestinationPath
             m_bRecurse = bRecurse
             For Each oRow As SweepData.SweepFilesRow In dtIgnoredFiles
-                m_hsSweepFiles.Add(IO.Path.GetFullPath(oRow.DestinationFullFileName))
+                m_hsSweepFiles.Add(FullPath(oRow.DestinationFullFileName))
             Next
         End Sub
 
@@ -48,7 +48,12 @@ Namespace Processing
 
         ''' <summary>Whether no file of the sweep is copied to this destination file.</summary>
         Protected Function FileNotInSweep(ByVal sFullName As String) As Boolean
-            Return Not m_hsSweepFiles.Contains(IO.Path.GetFullPath(sFullName))
+            Return Not m_hsSweepFiles.Contains(FullPath(sFullName))
+        End Function
+
+        ''' <summary>The paths use both separators ("\" from QualifyPath); either stands for the same folder.</summary>
+        Private Shared Function FullPath(ByVal sPath As String) As String
+            Return IO.Path.GetFullPath(sPath.Replace("\"c, "/"c))
         End Function
 
         Protected Sub RaiseSetCurrentFile(ByVal sPath As String, ByVal sName As String, ByVal lSize As Long)

@@ -17,7 +17,8 @@ Namespace Processing
             Try
                 Dim oSource As New IO.FileInfo(drSweepFile.FullFileName)
                 Dim oTarget As New IO.FileInfo(drSweepFile.DestinationFullFileName)
-                If oTarget.Exists AndAlso oTarget.Length = oSource.Length AndAlso oTarget.LastWriteTimeUtc = oSource.LastWriteTimeUtc Then
+                ' File systems keep times to their own precision (FAT to 2 seconds), so times this close count as equal.
+                If oTarget.Exists AndAlso oTarget.Length = oSource.Length AndAlso Math.Abs((oTarget.LastWriteTimeUtc - oSource.LastWriteTimeUtc).TotalSeconds) < 2 Then
                     Return FileProcessedState.fps_Skipped
                 End If
                 ValidateFolder(drSweepFile.DestinationPath)

@@ -88,8 +88,8 @@ Namespace Processing
             Dim iNextPos As Integer
             Dim sToken As String
 
-            sDate = Format(dRun, "ddmmyyyy")
-            sTime = Format(dRun, "hhMMss")
+            sDate = Format(dRun, "ddMMyyyy")
+            sTime = Format(dRun, "hhmmss")
             sTmp = sParamString
 
             ' Repeats until no "\\" is left, so a run of four backslashes collapses to one.

@@ -843,6 +843,8 @@ Partial Public Class cSweeper
             sTemp = sSourcePath
             sTemp = sTemp.Replace(":", "")
             sTemp = sTemp.Replace("\\", "")
+            ' A path rooted at "/" (Unix) would replace the destination instead of nesting under it.
+            sTemp = sTemp.TrimStart("/"c)
 
             If sGroup = "" Then
                 ' Files without a group are filed under "Advanced".

@@ -263,7 +263,7 @@ Public Class ProjectsHelper
 				oSchedule = ScheduleHelper.GetSchedule(sScheduleTaskLink)
 
 				oSchedule.Backuppath = sBackupLocation
-				oSchedule.BackupAppend = "#P"
+				oSchedule.BackupAppend = "#P#"
 			End If
 
 		Catch ex As Exception
