@@ -126,14 +126,17 @@ Module Program
         End If
 
         Dim oSweeper As New cSweeper(oProject, oSchedule, True, False, True, False, oManager.SavedProjectsPath)
-        AddHandler oSweeper.Complete, Sub(sReport As String) sCompletion = sReport
+        AddHandler oSweeper.Complete, Sub(sText As String) sCompletion = sText
         oSweeper.Sweep()
         oManager.SaveProjects()
 
         Dim sBackupPath As String = cPathCreator.CreateCustomPath(If(oSchedule.UseFTP, oSchedule.FTPRoot, oSchedule.Backuppath), oSchedule.BackupAppend, oProject.ProjectName, ScheduleHelper.WindowsTaskComment(oSchedule), oSchedule.UseFTP)
         Console.WriteLine(sCompletion)
         Console.WriteLine("Backup : " & sBackupPath)
-        Console.WriteLine("Report : " & IO.Path.Combine(sBackupPath, "ElnetecSweep_" & oProject.ProjectName & ".html"))
+        Dim sReport As String = IO.Path.Combine(sBackupPath, "ElnetecSweep_" & oProject.ProjectName & ".html")
+        ' Where the backup is no local folder, the report goes with the orphaned reports.
+        If Not IO.File.Exists(sReport) Then sReport = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Melvevan", "ElnetecSweep", "Orphaned Reports", "ElnetecSweep_" & oProject.ProjectName & ".html")
+        Console.WriteLine("Report : " & sReport)
         Console.WriteLine("Projects : " & oManager.SavedProjectsFile)
         Return If(oSweeper.SweepInfo.Results.Errors + oSweeper.SweepInfo.Results.Fatals = 0, 0, 1)
     End Function

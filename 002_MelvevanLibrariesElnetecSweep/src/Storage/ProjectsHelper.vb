@@ -296,7 +296,7 @@ Public Class ProjectsHelper
 		Dim pProj As ProjectConfig.ProjectsRow
 		' Delete only marks rows that were already loaded. They drop out of the file on the next
 		' WriteXml.
-		For Each pProj In g_dsProjects.Projects
+		For Each pProj In g_dsProjects.Projects.Select()
 			pProj.Delete()
 		Next
 	End Sub
