@@ -208,3 +208,44 @@ Public Class DupeDestroyerTests
         End Using
     End Sub
 End Class
+
+''' <summary>Job 8: the drive cleaner screen, which the README's example opens.</summary>
+Public Class CleanerTests
+    <Fact>
+    Public Sub Cleaner_ListsDrivesSortsUnwantedFilesAbortsAndLogs()
+        Dim sHome As String = Directory.CreateDirectory(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), ".cleaner_" & Guid.NewGuid.ToString("N"))).FullName
+        Dim sTemp As String = NewFolder("cleantmp_")
+        Try
+            WriteFile(sHome, "run.log", "log")
+            WriteFile(sHome, "empty.dat", "")
+            WriteFile(sHome, "old.bak", "bak")
+            WriteFile(sHome, "sub/~edit.tmp", "t")
+            WriteFile(sHome, "keep.txt", "keep")
+            WriteFile(sTemp, "scratch.txt", "s")
+            Using oForm As New frmCleaner
+                oForm.Show()
+                PumpUntil(Function() oForm.lvDrives.Items.Count > 0)
+                Assert.All(oForm.lvDrives.Items.Cast(Of ListViewItem), Sub(i) Assert.Matches("^[0-9.]+ [KMG]b$", i.SubItems(1).Text))
+                Assert.Equal(2, oForm.PieChart.Values.Length)
+
+                ' What a scan of the checked drives does, over two folders: the form sorts what the searcher finds.
+                Dim oSearcher As New Melvevan.Libraries.ElnetecSweep.Processing.cFolderSearcher(Nothing)
+                GetType(frmCleaner).GetProperty("m_oSearcher", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(oForm, oSearcher)
+                oSearcher.ScanFolder(sHome, sHome, "", True)
+                oSearcher.ScanFolder(sTemp, sTemp, "", True)
+                Assert.Equal("5", oForm.klblFilesFound.Text)
+                ' Backups, IE cache, logs, Firefox cache, temporary, zero-byte.
+                Assert.Equal({1D, 0D, 1D, 0D, 2D, 1D}, oForm.ScanPie.Values)
+                Assert.Equal({3D, 0D, 3D, 0D, 2D, 0D}, oForm.PieWasted.Values)
+
+                oForm.cmdAbort.PerformClick()
+                Assert.True(oSearcher.Abort)
+                oForm.btnShowLog.PerformClick()
+                Assert.Single(Application.OpenForms.OfType(Of frmMessges))
+                Application.OpenForms.OfType(Of frmMessges).Single.Close()
+            End Using
+        Finally
+            Directory.Delete(sHome, True)
+        End Try
+    End Sub
+End Class

@@ -284,7 +284,8 @@ Public Class frmCleaner
             ' The branches are tried in order, and a file lands in at most one category. A cache
             ' file ending in .log counts as cache, and an empty .bak counts as zero-byte rather
             ' than backup. Reordering the branches changes the totals.
-            If sFileName.StartsWith(sCache) Then
+            ' Where there is no cache folder (Mono on Linux gives ""), no file is cache.
+            If sCache <> "" AndAlso sFileName.StartsWith(sCache) Then
                 m_oUnwantedManager.Add(cUnwantedManager.eUnwantedFileType.eunftIECache, oFI)
                 ' Labels and pies refresh only when an unwanted file is added. The scanned count
                 ' shown can lag until the next one is found.
