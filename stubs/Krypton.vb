@@ -69,13 +69,14 @@ Namespace ComponentFactory.Krypton.Toolkit
 
     ''' <summary>Text, extra text and image of a control; each change redraws its owner.</summary>
     Public Class ContentValues
-        Private ReadOnly m_oOwner As Control
+        Private ReadOnly m_oShow As Action
         Private m_sText As String = ""
         Private m_sExtraText As String = ""
         Private m_oImage As Image
 
-        Friend Sub New(ByVal oOwner As Control)
-            m_oOwner = oOwner
+        ''' <summary>oShow redraws the owner with the new values.</summary>
+        Friend Sub New(ByVal oShow As Action)
+            m_oShow = oShow
         End Sub
 
         Public Property Text As String
@@ -118,13 +119,7 @@ Namespace ComponentFactory.Krypton.Toolkit
         End Property
 
         Private Sub Changed()
-            If TypeOf m_oOwner Is KryptonButton Then
-                CType(m_oOwner, KryptonButton).ShowValues()
-            ElseIf TypeOf m_oOwner Is KryptonLinkLabel Then
-                CType(m_oOwner, KryptonLinkLabel).ShowValues()
-            ElseIf TypeOf m_oOwner Is KryptonLabel Then
-                CType(m_oOwner, KryptonLabel).ShowValues()
-            End If
+            m_oShow()
         End Sub
     End Class
 
@@ -180,7 +175,7 @@ Namespace ComponentFactory.Krypton.Toolkit
 
         Public Sub New()
             MyBase.New()
-            Me.Values = New ContentValues(Me)
+            Me.Values = New ContentValues(AddressOf ShowValues)
             Me.TextImageRelation = TextImageRelation.ImageBeforeText
         End Sub
 
@@ -214,7 +209,7 @@ Namespace ComponentFactory.Krypton.Toolkit
 
         Public Sub New()
             MyBase.New()
-            Me.Values = New ContentValues(Me)
+            Me.Values = New ContentValues(AddressOf ShowValues)
         End Sub
 
         Public ReadOnly Property Values As ContentValues
@@ -231,7 +226,7 @@ Namespace ComponentFactory.Krypton.Toolkit
 
         Public Sub New()
             MyBase.New()
-            Me.Values = New ContentValues(Me)
+            Me.Values = New ContentValues(AddressOf ShowValues)
             Me.SetStyle(ControlStyles.SupportsTransparentBackColor Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw, True)
             Me.BackColor = Color.Transparent
             Me.AutoSize = True
