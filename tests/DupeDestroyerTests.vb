@@ -7,13 +7,14 @@ Public Class DupeDestroyerTests
     Private ReadOnly m_sCopies As String
 
     ''' <summary>
+    ''' The originals folder's name sorts after the copies folder's: the list's order, not the names', picks the originals.
     ''' Originals: same.txt "hello", img.png. Copies: same.txt "hello", renamed.txt "hello", other/same.txt
     ''' "world" (same name and size), longer/same.txt (same name, other size), img_copy.png, img2.png (another picture).
     ''' </summary>
     Public Sub New()
         Dim sRoot As String = NewFolder("dupes_")
-        m_sOriginals = Directory.CreateDirectory(Path.Combine(sRoot, "a")).FullName
-        m_sCopies = Directory.CreateDirectory(Path.Combine(sRoot, "b")).FullName
+        m_sOriginals = Directory.CreateDirectory(Path.Combine(sRoot, "zorig")).FullName
+        m_sCopies = Directory.CreateDirectory(Path.Combine(sRoot, "adupes")).FullName
         WriteFile(m_sOriginals, "same.txt", "hello")
         WriteFile(m_sCopies, "same.txt", "hello")
         WriteFile(m_sCopies, "renamed.txt", "hello")
@@ -51,8 +52,8 @@ Public Class DupeDestroyerTests
         Dim oForm As frmDupFiles = OpenWizard()
         oForm.btnNext.PerformClick()
         Assert.Equal("Select Folders and Scan Options", oForm.klblHeader.Text)
-        AddFolder(oForm, m_sCopies)
         AddFolder(oForm, m_sOriginals)
+        AddFolder(oForm, m_sCopies)
         oForm.cboMethod.SelectedIndex = iMethod
         oForm.btnNext.PerformClick()
         PumpUntil(Function() oForm.klblHeader.Text = "Duplicate Scan Results")
@@ -73,15 +74,15 @@ Public Class DupeDestroyerTests
             oForm.btnNext.PerformClick()
             AddFolder(oForm, m_sOriginals)
             AddFolder(oForm, m_sCopies)
-            Assert.Equal({"(Originals) a", "b"}, oForm.lvInclusions.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+            Assert.Equal({"(Originals) zorig", "adupes"}, oForm.lvInclusions.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
             oForm.lvInclusions.Items(1).Selected = True
             oForm.cmdUp.PerformClick()
-            Assert.Equal({"(Originals) b", "a"}, oForm.lvInclusions.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+            Assert.Equal({"(Originals) adupes", "zorig"}, oForm.lvInclusions.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
             oForm.lvInclusions.FocusedItem = oForm.lvInclusions.Items(1)
             RightClick(oForm.lvInclusions)
             oForm.cmnuRemove.PerformClick()
             oForm.cmsPaths.Close()
-            Assert.Equal({"(Originals) b"}, oForm.lvInclusions.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+            Assert.Equal({"(Originals) adupes"}, oForm.lvInclusions.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
             Assert.Equal(5, oForm.cboMethod.Items.Count)
         End Using
     End Sub
@@ -139,8 +140,9 @@ Public Class DupeDestroyerTests
             Assert.True(oForm.btnNext.Enabled)
         End If
         oForm.btnNext.PerformClick()
-        ' The clean-up runs inside the step to its page and ends on the final page.
+        ' The clean-up runs inside the step to its page and ends on the final page, under its own heading.
         Assert.Equal(0, oForm.pnlFinal.Parent.Controls.GetChildIndex(oForm.pnlFinal))
+        Assert.Equal("Process Complete", oForm.klblHeader.Text)
         Assert.False(oForm.btnNext.Enabled)
     End Sub
 
@@ -149,6 +151,12 @@ Public Class DupeDestroyerTests
         Dim sTarget As String = NewFolder("copyto_")
         Using oForm As frmDupFiles = ScanWith(1)
             oForm.chkKeepPaths.Checked = True
+            ' A file where the kept paths need a folder: every copy errs. The next clean-up counts only its own.
+            CleanUp(oForm, oForm.optCopy, WriteFile(sTarget, "notafolder", ""))
+            Assert.Equal("3", oForm.txtFilesErrored.Text)
+            oForm.btnBack.PerformClick()
+            oForm.btnBack.PerformClick()
+            oForm.txtNewPath.Text = ""
             CleanUp(oForm, oForm.optCopy, sTarget)
             Assert.Equal("3", oForm.txtFilesCleaned.Text)
             Assert.Equal("0", oForm.txtFilesErrored.Text)
@@ -156,6 +164,9 @@ Public Class DupeDestroyerTests
             Assert.True(File.Exists(Path.Combine(m_sCopies, "renamed.txt")))
             oForm.cmdAgain.PerformClick()
             Assert.Equal("Select Folders and Scan Options", oForm.klblHeader.Text)
+            oForm.lvInclusions.Items(1).Selected = True
+            oForm.cmdUp.PerformClick()
+            Assert.Equal({"(Originals) adupes", "zorig"}, oForm.lvInclusions.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
         End Using
     End Sub
 

@@ -78,8 +78,7 @@ Public Class cFileSystemScanner
         RaiseEvent ScanStart(m_bAbort)
 
         Dim lstScanRoots As List(Of String) = DirectCast(oParam, List(Of String))
-        ' This sorts the caller's list in place. Roots are scanned in sorted order.
-        lstScanRoots.Sort()
+        ' Roots are scanned in the order the caller lists them; the first holds the originals.
 
         For Each sPath In lstScanRoots
             ' Each root is passed to FileFound as sRelativeTo for every file found beneath it.

@@ -170,9 +170,12 @@ Public Class frmDupFiles
                 pnlCleanUp.BringToFront()
                 sDescription = "The program is now dealing with the Duplicates as you instructed."
                 sHeading = "Clean Up Progress"
+                Me.klblHeader.Text = sHeading
+                Me.klblDescription.Text = sDescription
                 ' ProcessFiles calls SetNextState from its Finally block, so the wizard has
-                ' already moved to es_Final before this call returns.
+                ' already moved to es_Final, with its own heading, before this call returns.
                 ProcessFiles(optQuarantine.Checked, optCopy.Checked, txtNewPath.Text)
+                Exit Sub
 
             Case etUIState.es_Final
                 pnlFinal.BringToFront()
@@ -397,6 +400,8 @@ Public Class frmDupFiles
             Me.pbClean.Value = 0
             m_bAbort = False
             Me.m_iFilesCleaned = 0
+            Me.m_iFilesSkipped = 0
+            Me.m_iFilesErrored = 0
 
 
             ' The bar counts originals, not individual files. An original with ten duplicates
