@@ -161,6 +161,7 @@ Public Class ElnetecSweepTests
         Using oKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\MelvevanSweepTest")
             oKey.SetValue("Name", "Value")
             oKey.SetValue("Count", 255, Microsoft.Win32.RegistryValueKind.DWord)
+            oKey.SetValue("Big", &H1122334455667788L, Microsoft.Win32.RegistryValueKind.QWord)
         End Using
         Dim sDestination As String = NewFolder("sweepdest_")
         Dim sMarker As String = Path.Combine(sDestination, "before.ran")
@@ -184,6 +185,8 @@ Public Class ElnetecSweepTests
         Assert.Equal({"Windows Registry Editor Version 5.00", "", "[" & RegistryKey & "]"}, asReg.Take(3))
         Assert.Contains("""Count""=dword:000000FF", asReg)
         Assert.Contains("""Name""=""Value""", asReg)
+        Assert.Contains("""Big""=hex(b):88,77,66,55,44,33,22,11", asReg)
+        Assert.Equal(0, oSweeper.SweepInfo.Results.Fatals)
         Assert.True(File.Exists(Path.Combine(sDestination, "Backup", "sweepindex.xml")))
         Dim sReport As String = File.ReadAllText(Path.Combine(sDestination, "Backup", "ElnetecSweep_Backup.html"))
         Assert.Contains("<h1>ElnetecSweep report - Backup</h1>", sReport)

@@ -1,5 +1,6 @@
 Imports Melvevan.Libraries.ElnetecSweep.Processing
 Imports Melvevan.Libraries.ElnetecSweep.Storage
+Imports Melvevan.Libraries.VelviTia.ErrorHandling
 
 ''' <summary>
 ''' The caller's part only: projects, folders, schedules and sweeps come from ElnetecSweep's own
@@ -23,6 +24,10 @@ Module Program
                 lstArgs.Add(asArgs(i))
             End If
         Next
+        ' The library reports its warnings and errors through GenericDebug's feedback; the caller shows them.
+        AddHandler GenericDebug.ApplicationFeedback, Sub(eLevel As GenericDebug.eMessageLevel, sMessage As String, oUserData As Object, sGroup As String)
+                                                         If eLevel >= GenericDebug.eMessageLevel.Warning Then Console.Error.WriteLine(sMessage)
+                                                     End Sub
         Select Case If(lstArgs.Count > 0, lstArgs(0), "")
             Case "scan"
                 If lstArgs.Count = 2 Then Return Scan(lstArgs(1))
@@ -71,6 +76,8 @@ Module Program
         If m_dicOptions.ContainsKey("--min-size") OrElse m_dicOptions.ContainsKey("--max-size") Then
             Dim oLimits As ProjectConfig.SizeFilterRow = cSizeFilterHelper.GetFilter(oProject, True)
             oLimits.Active = True
+            oLimits.SetLowerLimitNull()
+            oLimits.SetUpperLimitNull()
             If m_dicOptions.ContainsKey("--min-size") Then oLimits.LowerLimit = CLng(m_dicOptions("--min-size"))
             If m_dicOptions.ContainsKey("--max-size") Then oLimits.UpperLimit = CLng(m_dicOptions("--max-size"))
         End If

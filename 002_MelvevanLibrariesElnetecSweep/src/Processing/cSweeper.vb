@@ -632,8 +632,9 @@ Partial Public Class cSweeper
                                         sData = GetMultiStringAsBinaryString(oCurKey.GetValue(sVal))
                                         sData = "hex(7):" & sData.Remove(sData.Length - 1, 1)
                                     Case RegistryValueKind.QWord
-                                        sData = GetBinaryAsString(oCurKey.GetValue(sVal))
-                                        sData = "hex(9):" & sData.Remove(sData.Length - 1, 1)
+                                        ' A QWORD is written as its 8 bytes, low byte first.
+                                        sData = GetBytesString(BitConverter.GetBytes(CLng(oCurKey.GetValue(sVal))))
+                                        sData = "hex(b):" & sData.Remove(sData.Length - 1, 1)
                                     Case RegistryValueKind.String
                                         sData = """" & oCurKey.GetValue(sVal).ToString & """"
                                 End Select
