@@ -1,5 +1,5 @@
 ' Stand-in for a CD/DVD writer, a device that is not here: the "disc" is a folder, and burning
-' copies the staged folder into it under the volume label, recording what was written.
+' copies the staged folder into it under the volume label.
 Namespace DiscBurning
     Public Class DiscRecorder
         Private ReadOnly m_sDiscFolder As String
@@ -10,19 +10,14 @@ Namespace DiscBurning
 
         Public ReadOnly Property LastError As String = ""
 
-        ''' <summary>The files written by the last Burn, relative to the volume.</summary>
-        Public ReadOnly Property WrittenFiles As New List(Of String)
-
         Public Function Burn(ByVal sStagedFolder As String, ByVal sVolumeLabel As String) As Boolean
             Try
                 Dim sVolume As String = IO.Path.Combine(m_sDiscFolder, sVolumeLabel)
-                WrittenFiles.Clear()
                 For Each sFile As String In IO.Directory.GetFiles(sStagedFolder, "*", IO.SearchOption.AllDirectories)
                     Dim sRelative As String = sFile.Substring(sStagedFolder.TrimEnd(IO.Path.DirectorySeparatorChar).Length + 1)
                     Dim sTarget As String = IO.Path.Combine(sVolume, sRelative)
                     IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(sTarget))
                     IO.File.Copy(sFile, sTarget, True)
-                    WrittenFiles.Add(sRelative)
                 Next
                 Return True
             Catch ex As Exception

@@ -4,7 +4,6 @@
 Namespace ComponentFactory.Krypton.Toolkit
     Public Enum PaletteMode
         [Global]
-        ProfessionalSystem
         Office2007Silver
         Custom
     End Enum
@@ -27,13 +26,10 @@ Namespace ComponentFactory.Krypton.Toolkit
         Far
     End Enum
 
-    ''' <summary>Holds the base look; the controls that name it take their colours from it.</summary>
+    ''' <summary>The base look that the forms name. The controls keep it but read nothing from it: they draw with the fixed colours of BackColorOf.</summary>
     Public Class KryptonPalette
         Inherits System.ComponentModel.Component
         Public Property BasePaletteMode As PaletteMode = PaletteMode.Office2007Silver
-
-        Public Sub New()
-        End Sub
 
         Public Sub New(ByVal oContainer As System.ComponentModel.IContainer)
             oContainer.Add(Me)
@@ -143,7 +139,6 @@ Namespace ComponentFactory.Krypton.Toolkit
 
         Public Property Palette As KryptonPalette
         Public Property PaletteMode As PaletteMode = PaletteMode.Global
-        Public Property DirtyPaletteCounter As Integer
 
         Public Property PanelBackStyle As PaletteBackStyle
             Get

@@ -5,19 +5,13 @@ Imports System.Drawing.Drawing2D
 Namespace System.Drawing.PieChart
     Public Enum ShadowStyle
         NoShadow
-        UniformShadow
         GradualShadow
     End Enum
 
     Public Enum EdgeColorType
-        NoEdge
         SystemColor
-        SurfaceColor
-        FullContrast
         EnhancedContrast
         Contrast
-        DarkerThanSurface
-        LighterThanSurface
     End Enum
 
     Public Class PieChartControl
@@ -139,18 +133,8 @@ Namespace System.Drawing.PieChart
         End Function
 
         Private Function EdgeColorOf(ByVal colSurface As Color) As Color
-            Select Case EdgeColorType
-                Case EdgeColorType.SystemColor
-                    Return SystemColors.WindowText
-                Case EdgeColorType.SurfaceColor
-                    Return colSurface
-                Case EdgeColorType.FullContrast
-                    Return If(colSurface.GetBrightness > 0.4, Color.Black, Color.White)
-                Case EdgeColorType.LighterThanSurface
-                    Return ControlPaint.Light(colSurface)
-                Case Else
-                    Return ControlPaint.Dark(colSurface)
-            End Select
+            If EdgeColorType = EdgeColorType.SystemColor Then Return SystemColors.WindowText
+            Return ControlPaint.Dark(colSurface)
         End Function
 
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
@@ -164,7 +148,7 @@ Namespace System.Drawing.PieChart
                 For iLayer As Integer = CInt(sngDepth) To 1 Step -1
                     For Each oSlice In Slices()
                         Dim colSide As Color = ColorOf(oSlice.Item1)
-                        If ShadowStyle <> ShadowStyle.NoShadow Then colSide = ControlPaint.Dark(colSide, If(ShadowStyle = ShadowStyle.GradualShadow, CSng(iLayer / sngDepth / 2), 0.2F))
+                        If ShadowStyle = ShadowStyle.GradualShadow Then colSide = ControlPaint.Dark(colSide, CSng(iLayer / sngDepth / 2))
                         Dim rc As RectangleF = SliceRect(rcPie, oSlice.Item1, oSlice.Item2, oSlice.Item3)
                         rc.Offset(0, iLayer)
                         Using oBrush As New SolidBrush(colSide)
@@ -180,11 +164,9 @@ Namespace System.Drawing.PieChart
                 Using oBrush As New SolidBrush(colSurface)
                     e.Graphics.FillPie(oBrush, rc.X, rc.Y, rc.Width, rc.Height, oSlice.Item2, oSlice.Item3)
                 End Using
-                If EdgeColorType <> EdgeColorType.NoEdge Then
-                    Using oPen As New Pen(EdgeColorOf(colSurface), EdgeLineWidth)
-                        e.Graphics.DrawPie(oPen, rc.X, rc.Y, rc.Width, rc.Height, oSlice.Item2, oSlice.Item3)
-                    End Using
-                End If
+                Using oPen As New Pen(EdgeColorOf(colSurface), EdgeLineWidth)
+                    e.Graphics.DrawPie(oPen, rc.X, rc.Y, rc.Width, rc.Height, oSlice.Item2, oSlice.Item3)
+                End Using
                 If oSlice.Item1 < m_asTexts.Length AndAlso Not String.IsNullOrEmpty(m_asTexts(oSlice.Item1)) Then
                     Dim dMid As Double = (oSlice.Item2 + oSlice.Item3 / 2) * Math.PI / 180
                     Dim ptText As New PointF(CSng(rc.X + rc.Width / 2 + Math.Cos(dMid) * rc.Width / 3), CSng(rc.Y + rc.Height / 2 + Math.Sin(dMid) * rc.Height / 3))

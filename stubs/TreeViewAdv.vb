@@ -155,13 +155,6 @@ Namespace Aga.Controls.Tree
             End Set
         End Property
 
-        ''' <summary>The nodes shown, in order: the roots and the children of expanded nodes.</summary>
-        Public ReadOnly Property VisibleNodes As IEnumerable(Of TreeNodeAdv)
-            Get
-                Return m_lvRows.Items.Cast(Of ListViewItem).Select(Function(o) CType(o.Tag, TreeNodeAdv)).ToList
-            End Get
-        End Property
-
         Public Sub Expand(ByVal oNode As TreeNodeAdv, ByVal bExpand As Boolean)
             If oNode.IsLeaf Then Exit Sub
             If Not oNode.ChildrenLoaded Then
@@ -170,13 +163,6 @@ Namespace Aga.Controls.Tree
             End If
             oNode.IsExpanded = bExpand
             ShowRows()
-        End Sub
-
-        ''' <summary>Ticks or clears a node's check box, writing the value back to its item.</summary>
-        Public Sub SetChecked(ByVal oNode As TreeNodeAdv, ByVal bChecked As Boolean)
-            For Each oItem As ListViewItem In m_lvRows.Items
-                If oItem.Tag Is oNode Then oItem.Checked = bChecked
-            Next
         End Sub
 
         Private Function ReadChildren(ByVal oPath As TreePath) As List(Of TreeNodeAdv)

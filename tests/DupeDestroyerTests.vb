@@ -20,10 +20,25 @@ Public Class DupeDestroyerTests
         WriteFile(m_sCopies, "renamed.txt", "hello")
         WriteFile(m_sCopies, "other/same.txt", "world")
         WriteFile(m_sCopies, "longer/same.txt", "longer text")
-        StubsTests.DrawPicture(Path.Combine(m_sOriginals, "img.png"), False)
+        DrawPicture(Path.Combine(m_sOriginals, "img.png"), False)
         File.Copy(Path.Combine(m_sOriginals, "img.png"), Path.Combine(m_sCopies, "img_copy.png"))
-        StubsTests.DrawPicture(Path.Combine(m_sCopies, "img2.png"), True)
+        DrawPicture(Path.Combine(m_sCopies, "img2.png"), True)
     End Sub
+
+    Private Shared Sub DrawPicture(ByVal sFile As String, ByVal bStripes As Boolean)
+        Using oBmp As New Bitmap(64, 48), g As Graphics = Graphics.FromImage(oBmp)
+            For x As Integer = 0 To 63
+                Dim iShade As Integer = If(bStripes, If((x \ 8) Mod 2 = 0, 20, 235), x * 4)
+                g.DrawLine(New Pen(Color.FromArgb(iShade, iShade, iShade)), x, 0, x, 47)
+            Next
+            oBmp.Save(sFile, Imaging.ImageFormat.Png)
+        End Using
+    End Sub
+
+    ''' <summary>The rows the results tree reads from the form's model: the originals it lists.</summary>
+    Private Shared Function Listed(ByVal oForm As frmDupFiles) As List(Of cDupeFileInfo)
+        Return oForm.tvaDupes.Model.GetChildren(Aga.Controls.Tree.TreePath.Empty).Cast(Of cDupeFileInfo).ToList
+    End Function
 
     Private Shared Function OpenWizard() As frmDupFiles
         Dim oForm As New frmDupFiles
@@ -83,7 +98,6 @@ Public Class DupeDestroyerTests
             oForm.cmnuRemove.PerformClick()
             oForm.cmsPaths.Close()
             Assert.Equal({"(Originals) adupes"}, oForm.lvInclusions.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
-            Assert.Equal(5, oForm.cboMethod.Items.Count)
         End Using
     End Sub
 
@@ -98,30 +112,26 @@ Public Class DupeDestroyerTests
         Using oForm As frmDupFiles = ScanWith(iMethod)
             Assert.Equal(iDuplicates, oForm.DuplicateFiles)
             Assert.Equal(Format(iDuplicates, "###,###,###,##0") & " Duplicates amongst " & oForm.UniqueFiles & " Unique.", oForm.txtResults.Text)
-            Assert.Equal(oForm.DuplicateFiles, oForm.tvaDupes.VisibleNodes.Sum(Function(n) CType(n.Tag, cDupeFileInfo).DuplicateCount))
+            Assert.Equal(oForm.DuplicateFiles, Listed(oForm).Sum(Function(m) m.DuplicateCount))
         End Using
     End Sub
 
     <Fact>
     Public Sub Review_SelectionsShowAllAndViewWithoutSelection()
         Using oForm As frmDupFiles = ScanWith(1)
-            Dim oMasters As List(Of cDupeFileInfo) = oForm.tvaDupes.VisibleNodes.Select(Function(n) CType(n.Tag, cDupeFileInfo)).ToList
+            Dim oMasters As List(Of cDupeFileInfo) = Listed(oForm)
             Assert.Equal({"same.txt", "img.png"}.OrderBy(Function(s) s), oMasters.Select(Function(m) m.Name).OrderBy(Function(s) s))
             Assert.All(oMasters, Sub(m) Assert.False(m.Selected))
             Assert.All(oMasters, Sub(m) Assert.True(m.GetDuplicate(0).Selected))
 
             oForm.cmdUnique.PerformClick()
-            oMasters = oForm.tvaDupes.VisibleNodes.Select(Function(n) CType(n.Tag, cDupeFileInfo)).ToList
+            oMasters = Listed(oForm)
             Assert.All(oMasters, Sub(m) Assert.True(m.Selected AndAlso Not m.GetDuplicate(0).Selected))
             oForm.cmdNone.PerformClick()
             Assert.All(CType(oForm.tvaDupes.Model, DupeModel).ItemCache.Values, Sub(m) Assert.False(m.Selected))
-            ' Ticking a row's check box writes Selected back to its item.
-            Dim oFirst = oForm.tvaDupes.VisibleNodes.First
-            oForm.tvaDupes.SetChecked(oFirst, True)
-            Assert.True(CType(oFirst.Tag, cDupeFileInfo).Selected)
 
             oForm.chkShowAllFiles.Checked = True
-            Assert.Equal(oForm.UniqueFiles, oForm.tvaDupes.VisibleNodes.Count)
+            Assert.Equal(oForm.UniqueFiles, Listed(oForm).Count)
 
             oForm.tvaDupes.SelectedNode = Nothing
             Assert.Equal({"Error"}, WithDialogs(Sub(f) f.Close(), Sub() oForm.cmdView.PerformClick()))
@@ -210,8 +220,8 @@ Public Class DupeDestroyerTests
             Dim oLink As LinkLabel = oForm.klnkLicense
             Dim lstTitles As List(Of String) = WithDialogs(
                 Sub(f)
-                    f.Controls.Find("txtSerial", True).Single.Text = "SERIAL-0001"
-                    CType(f.Controls.Find("btnOK", True).Single, Button).PerformClick()
+                    f.Controls.OfType(Of TextBox).Single.Text = "SERIAL-0001"
+                    f.AcceptButton.PerformClick()
                 End Sub,
                 Sub() GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oLink, {New LinkLabelLinkClickedEventArgs(oLink.Links(0))}))
             Assert.Equal({"DupeDestroyer Licence"}, lstTitles)

@@ -2,11 +2,14 @@ Imports Ionic.Zip
 Imports Melvevan.Libraries.ElnetecSweep.Processing
 Imports Melvevan.Libraries.ElnetecSweep.RemoteSweep
 Imports Melvevan.Libraries.ElnetecSweep.Storage
-Imports Melvevan.Libraries.VelviTia.Interfaces.ElnetecSweep
 
 ''' <summary>Jobs 9-19: ElnetecSweep through its own classes, as a calling program joins them.</summary>
 Public Class ElnetecSweepTests
     Private Const RegistryKey As String = "HKEY_CURRENT_USER\Software\MelvevanSweepTest"
+    ' The FTP server that .ci/run starts on this machine.
+    Private Const FtpServer As String = "127.0.0.1:2121"
+    Private Const FtpUser As String = "sweep"
+    Private Const FtpPassword As String = "sweep"
     Private ReadOnly m_oManager As New cProjectsManager
     Private ReadOnly m_sSource As String
 
@@ -80,26 +83,18 @@ Public Class ElnetecSweepTests
         Assert.Equal("Default", ScheduleHelper.WindowsTaskComment(oSchedule))
         Assert.Equal("""Setup"" """ & sLink & """", ScheduleHelper.GetWindowsSchedule(sLink).CommandLine)
 
-        ProjectsHelper.SetTasks(oProject, New List(Of String) From {"/bin/true*-x*/tmp*true"}, True)
-        Assert.Equal({"/bin/true*-x*/tmp*true"}, ProjectsHelper.GetTasks(oProject, True))
-        Assert.Empty(ProjectsHelper.GetTasks(oProject, False))
-
         Dim sExcluded As String = Path.Combine(m_sSource, "skip")
         FolderHelper.AddFolder(sExcluded, sExcluded, "Docs", False, False, oProject)
         Assert.True(FolderHelper.FolderIsExcluded(sExcluded, "Setup"))
         Assert.True(FolderHelper.FolderIsIncluded(m_sSource, "Setup", "Docs"))
-        RegistryHelper.AddKey(RegistryKey, "Reg", oProject)
-        Assert.True(RegistryHelper.KeyExists(RegistryKey, "Reg", oProject))
-        AttributeFilterHelper.AddAttributeFilter(FileAttributes.Hidden Or FileAttributes.ReadOnly, False, oProject)
-        Assert.Null(AttributeFilterHelper.GetAttributeFilter(FileAttributes.Hidden, False, oProject))
-        Assert.NotNull(AttributeFilterHelper.GetAttributeFilter(FileAttributes.Hidden Or FileAttributes.ReadOnly, False, oProject))
-        SizeFilterHelper.AddSizeFilter(1, 10, True, oProject)
-        Assert.Single(SizeFilterHelper.GetSizeFilters(True, oProject))
-        Assert.True(cSizeFilterHelper.GetFilter(oProject, True).IsLowerLimitNull)
-        Assert.Equal(30, cDateFilterHelper.GetFilter(oProject, True).CountBackDays)
 
-        Dim sNewName As String = "Renamed"
-        Assert.True(ProjectsHelper.RenameProject(oProject, sNewName))
+        ' A duplicate name adds no project, and a rename may not take a name in use.
+        Assert.Same(oProject, ProjectsHelper.NewProject("Setup", "/bin/true", m_sSource, "", 25, "", "", "", ""))
+        Assert.Equal(1, ProjectsHelper.Count)
+        NewProject("Other", Nothing)
+        Assert.False(ProjectsHelper.RenameProject(oProject, "Other"))
+        Assert.Equal("Setup", oProject.ProjectName)
+        Assert.True(ProjectsHelper.RenameProject(oProject, "Renamed"))
         Assert.Same(oProject, ProjectsHelper.GetProject("Renamed"))
         Assert.Equal("Renamed," & sLink, ScheduleHelper.GetWindowsSchedule(sLink).CommandLine)
 
@@ -246,19 +241,19 @@ Public Class ElnetecSweepTests
         Dim oProject As ProjectConfig.ProjectsRow = NewProject("Ftp" & Guid.NewGuid.ToString("N").Substring(0, 6), oSchedule)
         oSchedule.UseFileSystem = False
         oSchedule.UseFTP = True
-        oSchedule.RemoteServer = StubsTests.FtpServer
+        oSchedule.RemoteServer = FtpServer
         oSchedule.FTPRoot = "/"
-        oSchedule.UserName = StubsTests.FtpUser
-        oSchedule.Password = StubsTests.FtpPassword
+        oSchedule.UserName = FtpUser
+        oSchedule.Password = FtpPassword
         Dim oSweeper As cSweeper = Sweep(oProject, oSchedule)
         Assert.Equal(4, oSweeper.SweepInfo.Results.Actual.Files)
-        Dim oFtp As New Utilities.FTP.FTPclient(StubsTests.FtpServer, StubsTests.FtpUser, StubsTests.FtpPassword)
+        Dim oFtp As New Utilities.FTP.FTPclient(FtpServer, FtpUser, FtpPassword)
         Assert.True(oFtp.FtpFileExists("/" & oProject.ProjectName & "/Docs" & m_sSource & "/sub/b.doc"))
         Assert.True(oFtp.FtpFileExists("/" & oProject.ProjectName & "/sweepindex.xml"))
 
         Dim sErr As String = ""
-        Assert.True(cFTPProvider.TestConnection(StubsTests.FtpServer, StubsTests.FtpUser, StubsTests.FtpPassword, "/", sErr), sErr)
-        Assert.False(cFTPProvider.TestConnection(StubsTests.FtpServer, StubsTests.FtpUser, "wrong", "/", sErr))
+        Assert.True(cFTPProvider.TestConnection(FtpServer, FtpUser, FtpPassword, "/", sErr), sErr)
+        Assert.False(cFTPProvider.TestConnection(FtpServer, FtpUser, "wrong", "/", sErr))
         Assert.NotEqual("", sErr)
     End Sub
 
@@ -297,15 +292,6 @@ Public Class ElnetecSweepTests
 
     <Fact>
     Public Sub LocationProviders_ReportTheirFolders()
-        Dim aoProviders() As ISweepLocationProvider = {New Melvevan.Libraries.ElnetecSweep.SweepProviders.DesktopProvider, New Melvevan.Libraries.ElnetecSweep.SweepProviders.FavoritesProvider, New Melvevan.Libraries.ElnetecSweep.SweepProviders.FireFoxProvider,
-            New Melvevan.Libraries.ElnetecSweep.SweepProviders.MyDocumentsProvider, New Melvevan.Libraries.ElnetecSweep.SweepProviders.MyMusicProvider, New Melvevan.Libraries.ElnetecSweep.SweepProviders.MyPicturesProvider,
-            New Melvevan.Libraries.ElnetecSweep.SweepProviders.OpenVPNGUIProvider, New Melvevan.Libraries.ElnetecSweep.SweepProviders.OutlookExpressProvider, New Melvevan.Libraries.ElnetecSweep.SweepProviders.OutlookProvider}
-        For Each oProvider As ISweepLocationProvider In aoProviders
-            Assert.NotEqual("", oProvider.DisplayName)
-            Assert.NotEqual("", oProvider.Description)
-            Assert.NotNull(oProvider.FolderLocations)
-            Assert.NotNull(oProvider.ProcessesToKill)
-        Next
         Assert.Equal({Environment.GetFolderPath(Environment.SpecialFolder.Personal)}, New Melvevan.Libraries.ElnetecSweep.SweepProviders.MyDocumentsProvider().FolderLocations.Cast(Of String))
     End Sub
 

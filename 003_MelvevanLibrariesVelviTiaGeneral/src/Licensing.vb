@@ -43,10 +43,8 @@ Namespace Global.Melvevan.Libraries.VelviTia.Licensing
 
             lblSerial.Text = "Enter the serial number of " & sProductName & " :"
             lblSerial.SetBounds(12, 12, 336, 20)
-            txtSerial.Name = "txtSerial"
             txtSerial.Text = sSerial
             txtSerial.SetBounds(12, 34, 336, 20)
-            btnOK.Name = "btnOK"
             btnOK.Text = "OK"
             btnOK.DialogResult = DialogResult.OK
             btnOK.SetBounds(192, 66, 75, 23)
