@@ -78,22 +78,25 @@ Public Class ElnetecSweepTests
     <Fact>
     Public Sub ProjectSetUp_HelpersKeepTheProjectsRows()
         Dim oSchedule As ProjectConfig.SchedulesRow = Nothing
-        Dim oProject As ProjectConfig.ProjectsRow = NewProject("Setup", oSchedule)
+        Dim oProject As ProjectConfig.ProjectsRow = NewProject("Setup's", oSchedule)
         Dim sLink As String = oSchedule.ScheduledTaskLink
         Assert.Equal("Default", ScheduleHelper.WindowsTaskComment(oSchedule))
-        Assert.Equal("""Setup"" """ & sLink & """", ScheduleHelper.GetWindowsSchedule(sLink).CommandLine)
+        Assert.Equal("""Setup's"" """ & sLink & """", ScheduleHelper.GetWindowsSchedule(sLink).CommandLine)
 
+        ' Project names with an apostrophe reach the folder lookups.
         Dim sExcluded As String = Path.Combine(m_sSource, "skip")
         FolderHelper.AddFolder(sExcluded, sExcluded, "Docs", False, False, oProject)
-        Assert.True(FolderHelper.FolderIsExcluded(sExcluded, "Setup"))
-        Assert.True(FolderHelper.FolderIsIncluded(m_sSource, "Setup", "Docs"))
+        Assert.True(FolderHelper.FolderIsExcluded(sExcluded, "Setup's"))
+        Assert.True(FolderHelper.FolderIsIncluded(m_sSource, "Setup's", "Docs"))
+        FolderHelper.RemoveFolders("Docs", "Setup's", False)
+        Assert.False(FolderHelper.FolderIsExcluded(sExcluded, "Setup's"))
 
         ' A duplicate name adds no project, and a rename may not take a name in use.
-        Assert.Same(oProject, ProjectsHelper.NewProject("Setup", "/bin/true", m_sSource, "", 25, "", "", "", ""))
+        Assert.Same(oProject, ProjectsHelper.NewProject("Setup's", "/bin/true", m_sSource, "", 25, "", "", "", ""))
         Assert.Equal(1, ProjectsHelper.Count)
         NewProject("Other", Nothing)
         Assert.False(ProjectsHelper.RenameProject(oProject, "Other"))
-        Assert.Equal("Setup", oProject.ProjectName)
+        Assert.Equal("Setup's", oProject.ProjectName)
         Assert.True(ProjectsHelper.RenameProject(oProject, "Renamed"))
         Assert.Same(oProject, ProjectsHelper.GetProject("Renamed"))
         Assert.Equal("Renamed," & sLink, ScheduleHelper.GetWindowsSchedule(sLink).CommandLine)
@@ -103,6 +106,7 @@ Public Class ElnetecSweepTests
         ' Clearing marks the loaded projects deleted; they are gone from the next file.
         m_oManager.SaveProjects()
         m_oManager.LoadProjects()
+        NewProject("Added", Nothing)
         ProjectsHelper.ClearProjects()
         m_oManager.SaveProjects()
         m_oManager.LoadProjects()
@@ -117,11 +121,18 @@ Public Class ElnetecSweepTests
         Assert.Equal("/backups", oSchedule.Backuppath)
         Assert.Equal("#P#", oSchedule.BackupAppend)
         Assert.True(FolderHelper.FolderIsIncluded(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "OneClick", "One-Click"))
+        ' Asked for again, the project is handed back with its schedule's link.
+        sLink = ""
+        Assert.Same(oProject, ProjectsHelper.NewOneClickProject("OneClick", "/bin/true", "/tmp", "/backups", "", 25, "", "", "", sLink))
+        Assert.Same(oSchedule, ScheduleHelper.GetSchedule(sLink))
     End Sub
 
     <Fact>
     Public Sub Scan_ListsOnlyFilesPassingEachFilter()
-        Dim oProject As ProjectConfig.ProjectsRow = NewProject("Scan", Nothing)
+        Dim oProject As ProjectConfig.ProjectsRow = NewProject("Scan's", Nothing)
+        ' A message raised before a sweeper's first run, here its own abort, is taken quietly.
+        Dim oIdle As New cSweeper(oProject, Nothing, True, False, True, False, m_oManager.SavedProjectsPath)
+        oIdle.Abort = True
         FolderHelper.AddFolder(Path.Combine(m_sSource, "skip"), Path.Combine(m_sSource, "skip"), "Docs", False, False, oProject)
         Assert.Equal({".h.txt", "a.txt", "b.doc"}, Scan(oProject))
 
@@ -157,6 +168,9 @@ Public Class ElnetecSweepTests
             oKey.SetValue("Name", "Value")
             oKey.SetValue("Count", 255, Microsoft.Win32.RegistryValueKind.DWord)
             oKey.SetValue("Big", &H1122334455667788L, Microsoft.Win32.RegistryValueKind.QWord)
+            oKey.SetValue("Dir ""x""", "C:\Temp ""y""")
+            oKey.SetValue("Multi", {"a", "b"}, Microsoft.Win32.RegistryValueKind.MultiString)
+
         End Using
         Dim sDestination As String = NewFolder("sweepdest_")
         Dim sMarker As String = Path.Combine(sDestination, "before.ran")
@@ -181,6 +195,9 @@ Public Class ElnetecSweepTests
         Assert.Contains("""Count""=dword:000000FF", asReg)
         Assert.Contains("""Name""=""Value""", asReg)
         Assert.Contains("""Big""=hex(b):88,77,66,55,44,33,22,11", asReg)
+        Assert.Contains("""Dir \""x\""""=""C:\\Temp \""y\""""", asReg)
+        Assert.Contains("""Multi""=hex(7):61,00,00,00,62,00,00,00,00,00", asReg)
+
         Assert.Equal(0, oSweeper.SweepInfo.Results.Fatals)
         Assert.True(File.Exists(Path.Combine(sDestination, "Backup", "sweepindex.xml")))
         Dim sReport As String = File.ReadAllText(Path.Combine(sDestination, "Backup", "ElnetecSweep_Backup.html"))
@@ -195,6 +212,9 @@ Public Class ElnetecSweepTests
         Assert.Equal(0, oSweeper.SweepInfo.Results.Actual.Files)
         Assert.False(File.Exists(BackedUp(sDestination, "Backup", "a.txt")))
         Assert.Equal(2, oProject.GetHistoryRows.Length)
+
+        ' Source folders apart only in letters outside ASCII get their own hash folders.
+        Assert.NotEqual(oSweeper.GetSHA1Hash("/src/é"), oSweeper.GetSHA1Hash("/src/ü"))
     End Sub
 
     <Fact>
@@ -217,6 +237,10 @@ Public Class ElnetecSweepTests
             Assert.NotNull(oZip("sweepindex.xml"))
             Assert.Equal(5, oZip.Count)
         End Using
+        ' The next run's report takes the next free name; the first stays.
+        Sweep(oProject, oSchedule)
+        Assert.True(File.Exists(Path.Combine(sDestination, "Zip", "ElnetecSweep_Zip.html")))
+        Assert.True(File.Exists(Path.Combine(sDestination, "Zip", "ElnetecSweep_Zip_1.html")))
     End Sub
 
     <Fact>
@@ -250,6 +274,13 @@ Public Class ElnetecSweepTests
         Dim oFtp As New Utilities.FTP.FTPclient(FtpServer, FtpUser, FtpPassword)
         Assert.True(oFtp.FtpFileExists("/" & oProject.ProjectName & "/Docs" & m_sSource & "/sub/b.doc"))
         Assert.True(oFtp.FtpFileExists("/" & oProject.ProjectName & "/sweepindex.xml"))
+
+        ' A file whose upload an abort cuts short errs.
+        WriteFile(m_sSource, "big.bin", New String("x"c, 5000))
+        oSweeper = New cSweeper(oProject, oSchedule, True, False, True, False, m_oManager.SavedProjectsPath)
+        AddHandler oSweeper.SetCurrentFileProgress, Sub(sPath, lSize, lCopied, dPerc) If lCopied > 0 AndAlso lCopied < lSize Then oSweeper.Abort = True
+        oSweeper.Sweep()
+        Assert.Equal(1, oSweeper.SweepInfo.Results.Errored)
 
         Dim sErr As String = ""
         Assert.True(cFTPProvider.TestConnection(FtpServer, FtpUser, FtpPassword, "/", sErr), sErr)
@@ -288,6 +319,10 @@ Public Class ElnetecSweepTests
         Assert.Contains(RegistryKey & "|Reg", lstFound, StringComparer.OrdinalIgnoreCase)
         Assert.Contains(RegistryKey & "\Child|Reg", lstFound, StringComparer.OrdinalIgnoreCase)
         Assert.Equal(lstFound.Count, oSearcher.Keys)
+        ' Without recursion only the key itself is found.
+        lstFound.Clear()
+        oSearcher.ScanKey(RegistryKey, "Reg", False)
+        Assert.Equal({RegistryKey & "|Reg"}, lstFound)
     End Sub
 
     <Fact>
@@ -299,6 +334,8 @@ Public Class ElnetecSweepTests
     Public Sub PathTokens_ExpandIntoTheDestination()
         Dim sPath As String = cPathCreator.CreateCustomPath("/base", "#P#\#U#\#D#", "Proj", "Sched", True)
         Assert.Equal("/base/Proj/" & Environment.UserName & "/" & Format(Now, "ddMMyyyy") & "/", sPath)
+        ' The time token is on the 24-hour clock.
+        Assert.StartsWith("/base/" & Format(Now, "HH"), cPathCreator.CreateCustomPath("/base", "#T#", "Proj", "Sched", True))
         Assert.Equal("/base/Sched%yyyy/", cPathCreator.CreateCustomPath("/base", "#S#%yyyy", "Proj", "Sched", True))
         Assert.Equal("/base/" & Format(Now, "yyyy") & "/", cPathCreator.CreateCustomPath("/base", "%yyyy%", "Proj", "Sched", True))
         Assert.Equal(Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\x", cPathCreator.ParseTokenPath("%Personal%\x"))

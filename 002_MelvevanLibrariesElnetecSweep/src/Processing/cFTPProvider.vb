@@ -42,13 +42,17 @@ Namespace Processing
                 Return True
             Catch ex As Exception
                 GenericDebug.InfoFeedback("Index File creation failed. Reason : " & ex.Message)
+            Finally
+                ' The local copy is only needed for the upload.
+                If IO.File.Exists(sTmp) Then IO.File.Delete(sTmp)
             End Try
 
         End Function
 
         ''' <summary>
         ''' Returns fps_Processed or fps_Errored. Any failure in the delete, upload or verify stage
-        ''' becomes fps_Errored rather than an exception, and sMessage is left unchanged.
+        ''' becomes fps_Errored rather than an exception, and sMessage is left unchanged; a
+        ''' destination folder that cannot be made errs the file with its reason in sMessage.
         ''' </summary>
         Protected Overrides Function InternalProcessFile(ByVal drSweepFile As SweepData.SweepFilesRow, ByRef sMessage As String) As FileProcessedState
             Dim eRetVal As FileProcessedState = FileProcessedState.fps_Unknown
@@ -59,9 +63,13 @@ Namespace Processing
                 ' keeps the FTP form.
                 drSweepFile.DestinationPath = drSweepFile.DestinationPath.Replace("\", "/")
                 ' sLastPath starts empty on every call, so ValidateFolder runs for every file
-                ' whose destination path is not empty.
+                ' whose destination path is not empty. A folder that cannot be made or entered
+                ' errs the file, with the reason reported when logging is verbose.
                 If sLastPath <> drSweepFile.DestinationPath Then
-                    Me.ValidateFolder(drSweepFile.DestinationPath)
+                    If Me.ValidateFolder(drSweepFile.DestinationPath, VerboseLogging) = False Then
+                        sMessage = "The folder " & drSweepFile.DestinationPath & " could not be created or entered"
+                        Return FileProcessedState.fps_Errored
+                    End If
                     sLastPath = drSweepFile.DestinationPath
                 End If
                 Try
@@ -71,7 +79,10 @@ Namespace Processing
                         ftp.FtpDelete(drSweepFile.DestinationFullFileName)
                     End If
                     If VerboseLogging Then GenericDebug.Feedback(GenericDebug.eMessageLevel.levelInformation, "Uploading - " & drSweepFile.FullFileName)
-                    Me.PerformStreamedUpload(drSweepFile.FullFileName, drSweepFile.DestinationFullFileName)
+                    ' An upload cut short by an abort leaves a partial remote file, so it errs.
+                    If Me.PerformStreamedUpload(drSweepFile.FullFileName, drSweepFile.DestinationFullFileName) = False Then
+                        Throw New ApplicationException("The upload of " & drSweepFile.DestinationFullFileName & " was not completed")
+                    End If
                     ' Only presence is checked, not size. A missing file is thrown and caught
                     ' below as fps_Errored.
                     If ftp.FtpFileExists(drSweepFile.DestinationFullFileName) = False Then
@@ -204,9 +215,13 @@ Namespace Processing
                 ' The upload payload is a zero-byte file.
                 wr = System.IO.File.CreateText(sTmp)
                 wr.Close()
-                If ftp.Upload(sTmp, sWorkingPath & "/test.log") = False Then
-                    Throw New ApplicationException("Upload test failed. Please check Permissons")
-                End If
+                Try
+                    If ftp.Upload(sTmp, sWorkingPath & "/test.log") = False Then
+                        Throw New ApplicationException("Upload test failed. Please check Permissons")
+                    End If
+                Finally
+                    System.IO.File.Delete(sTmp)
+                End Try
 
                 If ftp.FtpDelete(sWorkingPath & "/test.log") = False Then
                     sErr &= "File deletion test failed. Please check Permissons" & vbNewLine

@@ -89,7 +89,7 @@ Namespace Processing
             Dim sToken As String
 
             sDate = Format(dRun, "ddMMyyyy")
-            sTime = Format(dRun, "hhmmss")
+            sTime = Format(dRun, "HHmmss")
             sTmp = sParamString
 
             ' Repeats until no "\\" is left, so a run of four backslashes collapses to one.

@@ -19,6 +19,7 @@ Namespace Processing
         ''' <summary>
         ''' sKey must start with a full hive name, as in "HKEY_LOCAL_MACHINE\SOFTWARE". An
         ''' unrecognised hive leaves m_oRegRoot Nothing, and the walk ends in the error handler.
+        ''' With bRecurse False only sKey itself is reported, not its subkeys.
         ''' </summary>
         Public Sub ScanKey(ByVal sKey As String, ByVal sGroup As String, ByVal bRecurse As Boolean)
             Dim sTmpRootName As String = sKey
@@ -80,9 +81,9 @@ Namespace Processing
                 m_iKeys += 1
                 ' "HKEY_CURRENT_USER\Software" becomes "Software". A bare hive name has no "\" to
                 ' strip and stays equal to the root name.
-                sTmpKey = sKey.Replace(m_oRegRoot.Name & "\", "")
+                sTmpKey = Replace(sKey, m_oRegRoot.Name & "\", "", , , CompareMethod.Text)
                 ' if The Recursive search was reset back to the incoming key then we need this to stop at the next level
-                If sTmpKey = m_oRegRoot.Name Then
+                If String.Compare(sTmpKey, m_oRegRoot.Name, True) = 0 Then
                     oKey = m_oRegRoot
                 Else
                     Try
@@ -93,7 +94,8 @@ Namespace Processing
                     End Try
                 End If
                 Try
-                    If Not IsNothing(oKey) AndAlso oKey.SubKeyCount > 0 Then
+                    ' Without bRecurse only the key itself is reported.
+                    If Not IsNothing(oKey) AndAlso bRecurse AndAlso oKey.SubKeyCount > 0 Then
 
                         aNames = oKey.GetSubKeyNames
                         For lCount = 0 To aNames.Length - 1
@@ -104,6 +106,9 @@ Namespace Processing
                     End If
                 Catch ex As Exception
                     GenericDebug.WarningFeedback(ex.Message)
+                Finally
+                    ' A subkey opened here is closed; the hive root stays open.
+                    If Not IsNothing(oKey) AndAlso Not oKey Is m_oRegRoot Then oKey.Close()
                 End Try
             Catch ex As Exception
                 g_Debug.HandleError(ex)

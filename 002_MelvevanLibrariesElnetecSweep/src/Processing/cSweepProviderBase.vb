@@ -156,8 +156,9 @@ Namespace Processing
 
                         Me.RaiseSetCurrentFile(drSweepFile.Path, drSweepFile.File, drSweepFile.FileSize)
 
-                        ' sMessage is not reset between files. It keeps the previous file's text
-                        ' unless the override assigns it.
+                        ' sMessage starts empty for each file, so an error logs only this file's
+                        ' text.
+                        sMessage = ""
                         oResult = Me.InternalProcessFile(drSweepFile, sMessage)
 
                         ' This runs before IncrementProcessed. If it throws, the file is not
@@ -188,10 +189,13 @@ Namespace Processing
 
                 ' Any exception, from an override or from clearing an archive flag, stops the
                 ' whole run. Remaining files, post-processing and the index save are skipped. The
-                ' function returns False because this path has no Return.
-                With Me.m_stSweepInfo.Results
-                    .Fatals += 1
-                End With
+                ' function returns False because this path has no Return. Without a sweep info
+                ' object the fatal error is only reported.
+                If Not IsNothing(Me.m_stSweepInfo) Then
+                    With Me.m_stSweepInfo.Results
+                        .Fatals += 1
+                    End With
+                End If
 
                 ErrorHandling.GenericDebug.Feedback(Melvevan.Libraries.VelviTia.ErrorHandling.GenericDebug.eMessageLevel.meFatal, "A Fatal Error Occured : " & e.Message)
 

@@ -613,9 +613,9 @@ Partial Public Class cSweeper
                                 Select Case eType
                                     Case RegistryValueKind.Binary
                                         sData = GetBinaryAsString(oCurKey.GetValue(sVal))
-                                        ' Remove drops the trailing comma that GetBytesString
-                                        ' leaves after the last byte.
-                                        sData = "hex:" & sData.Remove(sData.Length - 1, 1)
+                                        ' TrimEnd drops the trailing comma that GetBytesString
+                                        ' leaves after the last byte; an empty value has none.
+                                        sData = "hex:" & sData.TrimEnd(","c)
                                     Case RegistryValueKind.DWord
                                         ' Hex of a DWORD is at most 8 digits, and padding fixes
                                         ' the width. For example, 255 becomes "dword:000000FF",
@@ -627,23 +627,27 @@ Partial Public Class cSweeper
                                         ' Expandable strings are written as their UTF-16LE bytes,
                                         ' so "A" becomes "41,00".
                                         sData = GetStringAsBinaryString(oCurKey.GetValue(sVal))
-                                        sData = "hex(2):" & sData.Remove(sData.Length - 1, 1)
+                                        sData = "hex(2):" & sData.TrimEnd(","c)
                                     Case RegistryValueKind.MultiString
                                         sData = GetMultiStringAsBinaryString(oCurKey.GetValue(sVal))
-                                        sData = "hex(7):" & sData.Remove(sData.Length - 1, 1)
+                                        sData = "hex(7):" & sData.TrimEnd(","c)
                                     Case RegistryValueKind.QWord
                                         ' A QWORD is written as its 8 bytes, low byte first.
                                         sData = GetBytesString(BitConverter.GetBytes(CLng(oCurKey.GetValue(sVal))))
                                         sData = "hex(b):" & sData.Remove(sData.Length - 1, 1)
                                     Case RegistryValueKind.String
-                                        sData = """" & oCurKey.GetValue(sVal).ToString & """"
+                                        ' Backslashes and quotes are escaped as .reg files need.
+                                        sData = """" & oCurKey.GetValue(sVal).ToString.Replace("\", "\\").Replace("""", "\""") & """"
+                                    Case Else
+                                        ' A value of kind None is written as its raw bytes.
+                                        sData = "hex(0):" & GetBinaryAsString(oCurKey.GetValue(sVal)).TrimEnd(","c)
                                 End Select
 
                                 'if data can be read
                                 If sVal = "" Then
                                     sVal = "@"
                                 Else
-                                    sVal = """" & sVal & """"
+                                    sVal = """" & sVal.Replace("\", "\\").Replace("""", "\""") & """"
                                 End If
 
                                 stWriteFile.WriteLine(sVal & "=" & sData)
@@ -712,7 +716,8 @@ Partial Public Class cSweeper
         For i As Integer = 0 To aBytes.Length - 1
             sResult &= String.Format("{0:X2},", aBytes(i))
 
-            If i > 0 And i Mod 20 = 0 Then
+            ' No line break follows the last byte, so the text always ends with its comma.
+            If i > 0 And i Mod 20 = 0 And i < aBytes.Length - 1 Then
                 ' End Of Line.
                 sResult &= " \" & vbCrLf
 
@@ -728,9 +733,9 @@ Partial Public Class cSweeper
         Dim asData() As String
         Dim sString As String
 
-        ' The entries are joined with single spaces and the result is encoded as UTF-16LE.
+        ' Each entry ends with a null and the list with one more, encoded as UTF-16LE.
         asData = CType(oData, System.String())
-        sString = Join(asData, " ")
+        sString = If(asData.Length = 0, "", Join(asData, vbNullChar) & vbNullChar) & vbNullChar
         sResult = GetBytesString(enc.GetBytes(sString))
         Return sResult
     End Function
@@ -870,7 +875,7 @@ Partial Public Class cSweeper
         Dim sha1Obj As New SHA1CryptoServiceProvider
 
         'Convert the input string to a byte[] and compute the hash.
-        Dim bytesToHash() As Byte = System.Text.Encoding.ASCII.GetBytes(strToHash)
+        Dim bytesToHash() As Byte = System.Text.Encoding.UTF8.GetBytes(strToHash)
 
         bytesToHash = sha1Obj.ComputeHash(bytesToHash)
 
@@ -913,6 +918,8 @@ Partial Public Class cSweeper
     ''' the report. It writes into m_stSweepInfo, which Sweep replaces at the start of each run.
     ''' </summary>
     Private Sub SpecialFeedback(ByVal eLevel As Melvevan.Libraries.VelviTia.ErrorHandling.GenericDebug.eMessageLevel, ByVal sMessage As String, ByVal oUserData As Object, ByVal sGroup As String)
+        ' Before the first Sweep there is no run to count into.
+        If IsNothing(m_stSweepInfo) Then Exit Sub
         Select Case eLevel
             Case GenericDebug.eMessageLevel.Warning
                 m_stSweepInfo.Results.Warnings += 1

@@ -95,15 +95,17 @@ Namespace RemoteSweep
         Public Function GetSweepStatus(ByRef sThreadStatus As String) As eSweepStatus
             Trace("Call " & System.Reflection.MethodBase.GetCurrentMethod.Name)
             Dim eStatus As eSweepStatus = eSweepStatus.ess_Uknown
+            ' Read once, as the Complete handler may clear the field meanwhile.
+            Dim oThr As Threading.Thread = m_oThr
             '
             Try
                 ' Running means only that m_oThr is still set. The Complete handler is the only
                 ' place that clears it. sThreadStatus is left unchanged when not running.
-                If m_oThr Is Nothing Then
+                If oThr Is Nothing Then
                     eStatus = eSweepStatus.ess_NotRunning
                 Else
                     eStatus = eSweepStatus.ess_Running
-                    sThreadStatus = m_oThr.ThreadState.ToString
+                    sThreadStatus = oThr.ThreadState.ToString
                 End If
             Catch ex As Exception
                 m_sLastError = ex.Message & ControlChars.CrLf & ControlChars.CrLf & ex.StackTrace

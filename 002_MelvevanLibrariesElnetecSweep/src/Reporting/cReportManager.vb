@@ -103,9 +103,11 @@ Namespace Reporting
                     IO.File.Delete(sFile)
                 End If
                 '
+                ' An earlier report keeps its file: the next free name _1, _2 ... is taken.
                 iIncrement = 1
-                While IO.File.Exists(sFile & ".htm")
-                    sFile = sPath & "ElnetecSweep_" & m_oSweepInfo.SweepName & "_" & CStr(iIncrement)
+                While IO.File.Exists(sFile & ".html")
+                    sFile = IO.Path.Combine(sPath, "ElnetecSweep_" & m_oSweepInfo.SweepName & "_" & CStr(iIncrement))
+                    iIncrement += 1
                 End While
                 'This is the report filename
                 sSavedReportFilename = sFile & ".html"

@@ -42,7 +42,7 @@ Namespace Storage
             Dim dtRows() As System.Data.DataRow = Nothing
             Dim oResult As ProjectConfig.AttributeFiltersRow = Nothing
             '
-            dtRows = g_dsProjects.AttributeFilters.Select("ProjectName = '" & oProj.ProjectName & _
+            dtRows = g_dsProjects.AttributeFilters.Select("ProjectName = '" & oProj.ProjectName.Replace("'", "''") & _
                         "' AND Attributes = " & CStr(CInt(eAttr)) & _
                         " AND Included = " & CStr(bIncluded))
             '
@@ -68,7 +68,7 @@ Namespace Storage
             ' AttributeFiltersRow.
             Dim oResult As ProjectConfig.AttributeFiltersRow = Nothing
             '
-            Return g_dsProjects.AttributeFilters.Select("ProjectName = '" & oProj.ProjectName & _
+            Return g_dsProjects.AttributeFilters.Select("ProjectName = '" & oProj.ProjectName.Replace("'", "''") & _
                         "' AND Included = " & CStr(bIncluded))
         End Function
 

@@ -98,10 +98,10 @@ Namespace Storage
             Dim dtRows() As System.Data.DataRow
             Try
                 If bIncluded Then
-                    dtRows = g_dsProjects.IncludedFolders.Select("ProjectName = '" & sProjectName & _
-                                            "' AND BackupGroup = '" & sBackupGroup & "'")
+                    dtRows = g_dsProjects.IncludedFolders.Select("ProjectName = '" & sProjectName.Replace("'", "''") & _
+                                            "' AND BackupGroup = '" & sBackupGroup.Replace("'", "''") & "'")
                 Else
-                    dtRows = g_dsProjects.ExcludedFolders.Select("ProjectName = '" & sProjectName & "'")
+                    dtRows = g_dsProjects.ExcludedFolders.Select("ProjectName = '" & sProjectName.Replace("'", "''") & "'")
                 End If
                 '
                 Dim oRow As System.Data.DataRow
@@ -127,7 +127,7 @@ Namespace Storage
             Dim a As New ArrayList
 
             Dim oRow As ProjectConfig.ExcludedFoldersRow
-            For Each oRow In g_dsProjects.ExcludedFolders.Select("ProjectName = '" & sProjectName & "'")
+            For Each oRow In g_dsProjects.ExcludedFolders.Select("ProjectName = '" & sProjectName.Replace("'", "''") & "'")
                 a.Add(oRow.Path)
             Next
 
@@ -157,7 +157,7 @@ Namespace Storage
             sPath = sPath.Replace("'", "''")
             '
             Dim dtRows() As System.Data.DataRow
-            dtRows = g_dsProjects.ExcludedFolders.Select("ProjectName = '" & sProjectName & _
+            dtRows = g_dsProjects.ExcludedFolders.Select("ProjectName = '" & sProjectName.Replace("'", "''") & _
                                 "' AND Path = '" & sPath & "'")
             Return dtRows.Length > 0
         End Function
@@ -169,7 +169,7 @@ Namespace Storage
             sPath = sPath.Replace("'", "''")
             '
             Dim dtRows() As System.Data.DataRow
-            dtRows = g_dsProjects.IncludedFolders.Select("ProjectName = '" & sProjectName & _
+            dtRows = g_dsProjects.IncludedFolders.Select("ProjectName = '" & sProjectName.Replace("'", "''") & _
                                 "' AND Path = '" & sPath & "'")
             Return dtRows.Length > 0
         End Function

@@ -215,11 +215,15 @@ Public Class ProjectsHelper
 				' This hands the generated Windows task name back to the caller, and
 				' NewOneClickProject looks up the schedule by it.
 				sScheduleTaskLink = oSchedule.ScheduledTaskLink
+			ElseIf oProject.GetSchedulesRows.Length > 0 Then
+				' An existing project hands back the link of its first schedule.
+				sScheduleTaskLink = oProject.GetSchedulesRows(0).ScheduledTaskLink
 			End If
 
 		Catch ex As Exception
-			' On failure the caller gets Nothing. A row added before the failure stays in the
-			' table.
+			' On failure the caller gets Nothing, and a row added before the failure is taken
+			' out of the table again.
+			If Not IsNothing(oProject) AndAlso oProject.RowState = DataRowState.Added Then oProject.Delete()
 			oProject = Nothing
 			g_Debug.HandleError(ex)
 		End Try
@@ -258,8 +262,8 @@ Public Class ProjectsHelper
 				AddFolders(oProject, New SweepProviders.OutlookExpressProvider(), sProfile)
 				AddFolders(oProject, New SweepProviders.OutlookProvider(), sProfile)
 
-				' Relies on NewProject having set sScheduleTaskLink. For a name that already
-				' existed, this is whatever the caller passed.
+				' Relies on NewProject having set sScheduleTaskLink, for a name that already
+				' existed too.
 				oSchedule = ScheduleHelper.GetSchedule(sScheduleTaskLink)
 
 				oSchedule.Backuppath = sBackupLocation

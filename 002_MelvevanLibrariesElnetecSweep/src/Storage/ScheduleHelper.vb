@@ -129,12 +129,17 @@ Public Class ScheduleHelper
 			If IsNothing(oTaskSchedule) Then
 				' Create Name for new Task
 				sName = oProj.ProjectName & "-" & sDescription & "-" & iNum.Next(100, 999)
-				' Backslash, slash, pipe and colon are not valid in Windows file names, so they
-				' are replaced with spaces.
+				' Backslash, slash, pipe, colon, asterisk, question mark, quote and angle
+				' brackets are not valid in Windows file names, so they are replaced with spaces.
 				sName = sName.Replace("\", " ")
 				sName = sName.Replace("/", " ")
 				sName = sName.Replace("|", " ")
 				sName = sName.Replace(":", " ")
+				sName = sName.Replace("*", " ")
+				sName = sName.Replace("?", " ")
+				sName = sName.Replace("""", " ")
+				sName = sName.Replace("<", " ")
+				sName = sName.Replace(">", " ")
 
 				oTaskSchedule = oTaskScheduler.Add(sName)
 			Else
@@ -212,6 +217,8 @@ Public Class ScheduleHelper
 			g_dsProjects.Schedules.AddSchedulesRow(oSchedule)
 
 		Catch ex As Exception
+			' A schedule that could not be completed is not handed back.
+			oSchedule = Nothing
 			g_Debug.HandleError(ex)
 		End Try
 
