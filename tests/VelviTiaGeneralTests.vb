@@ -17,6 +17,9 @@ Public Class VelviTiaGeneralTests
 
         Assert.True(bSent, sResult)
         Assert.Equal("Mail sent", sResult)
+        ' The attached file is released once the mail is sent.
+        Using oFile As New FileStream(sAttachment, FileMode.Open, FileAccess.ReadWrite, FileShare.None)
+        End Using
     End Sub
 
     <Fact>

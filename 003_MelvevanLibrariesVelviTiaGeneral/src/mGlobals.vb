@@ -9,7 +9,7 @@ Public Module mGLobals
     Public Function SendEmail(ByVal strMessage As String, ByVal sAttachments As String, ByVal strToAddress As String, ByVal strCCAddress As String, ByVal strFromAddress As String, ByVal strSubject As String, ByVal sSMTPServer As String, ByVal iPort As Integer, ByVal sUserName As String, ByVal sPassword As String, ByRef sResult As String) As Boolean
 
         Dim smtpC As New SmtpClient
-        Dim Msg As MailMessage
+        Dim Msg As MailMessage = Nothing
 
         Try
             Windows.Forms.Cursor.Current = Windows.Forms.Cursors.AppStarting
@@ -67,6 +67,12 @@ Public Module mGLobals
 
             sResult &= "--------------------------------------------------------------"
         Finally
+            ' The attachments are disposed first, which closes their files (Mono's message does
+            ' not dispose them itself).
+            If Not IsNothing(Msg) Then
+                Msg.Attachments.Dispose()
+                Msg.Dispose()
+            End If
             Windows.Forms.Cursor.Current = Windows.Forms.Cursors.Default
         End Try
     End Function
@@ -86,13 +92,14 @@ Public Module mGLobals
     End Function
     ''' <summary>
     ''' Only non-zero leading units are shown, milliseconds are ignored and the text ends with a
-    ''' space, e.g. 65 seconds gives "01m 05s ".
+    ''' space, e.g. 65 seconds gives "01m 05s "; whole days count in the hours, so 24 hours gives
+    ''' "24h 00m 00s ".
     ''' </summary>
     Public Function ReduceTime(ByRef ts As TimeSpan) As String
         Dim rtn As String = ""
 
-        If ts.Hours > 0 Then
-            rtn &= Format(ts.Hours, "00") & "h "
+        If ts.TotalHours >= 1 Then
+            rtn &= Format(Int(ts.TotalHours), "00") & "h "
             rtn &= Format(ts.Minutes, "00") & "m "
             rtn &= Format(ts.Seconds, "00") & "s "
         ElseIf ts.Minutes > 0 Then
