@@ -10,11 +10,14 @@ Public Class DupeDestroyerTests
     ''' The originals folder's name sorts after the copies folder's: the list's order, not the names', picks the originals.
     ''' Originals: same.txt "hello", img.png. Copies: same.txt "hello", renamed.txt "hello", other/same.txt
     ''' "world" (same name and size), longer/same.txt (same name, other size), img_copy.png, img2.png (another picture).
+    ''' Names apart only in a letter outside ASCII are no duplicates: é.txt and ü.txt.
     ''' </summary>
     Public Sub New()
         Dim sRoot As String = NewFolder("dupes_")
         m_sOriginals = Directory.CreateDirectory(Path.Combine(sRoot, "zorig")).FullName
         m_sCopies = Directory.CreateDirectory(Path.Combine(sRoot, "adupes")).FullName
+        WriteFile(m_sOriginals, "é.txt", "e")
+        WriteFile(m_sCopies, "ü.txt", "u")
         WriteFile(m_sOriginals, "same.txt", "hello")
         WriteFile(m_sCopies, "same.txt", "hello")
         WriteFile(m_sCopies, "renamed.txt", "hello")
@@ -196,6 +199,12 @@ Public Class DupeDestroyerTests
     <Fact>
     Public Sub CleanUp_QuarantineMovesUnderAppData()
         Using oForm As frmDupFiles = ScanWith(1)
+            ' On the options page the folder's link opens it (made if need be) or says why it can't, before any run.
+            oForm.btnNext.PerformClick()
+            Dim oLink As LinkLabel = oForm.lnkQPath
+            WithDialogs(Sub(f) f.Close(), Sub() GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oLink, {New LinkLabelLinkClickedEventArgs(oLink.Links(0))}))
+            Assert.True(Directory.Exists(oLink.Text))
+            oForm.btnBack.PerformClick()
             CleanUp(oForm, oForm.optQuarantine, "")
             Dim sQuarantine As String = oForm.lnkQPath.Text
             Assert.Equal(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Melvevan", "DupeDestroyer", "Quarantine"), sQuarantine)
@@ -239,7 +248,7 @@ Public Class CleanerTests
         Try
             WriteFile(sHome, "run.log", "log")
             WriteFile(sHome, "empty.dat", "")
-            WriteFile(sHome, "old.bak", "bak")
+            WriteFile(sHome, "OLD.BAK", "bak")
             WriteFile(sHome, "sub/~edit.tmp", "t")
             WriteFile(sHome, "keep.txt", "keep")
             WriteFile(sTemp, "scratch.txt", "s")

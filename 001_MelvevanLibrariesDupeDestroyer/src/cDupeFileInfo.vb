@@ -134,6 +134,8 @@ Public Class cDupeFileInfo
 
             End If
 
+            ' A file whose icon could not be had shows none.
+            If IsNothing(m_icoIcon) Then Return Nothing
             Return CType(m_icoIcon.ToBitmap, Drawing.Bitmap)
 
         End Get

@@ -101,21 +101,21 @@ Public Class cFileComparer
     End Function
 
     ''' <summary>
-    ''' Returns the SHA1 of the ASCII bytes of the text as uppercase hex digits; it is only used as
-    ''' a comparison key.
+    ''' Returns the SHA1 of the UTF-8 bytes of the text as uppercase hex digits, two a byte; it is
+    ''' only used as a comparison key.
     ''' </summary>
     Private Function SHA1(ByVal sText As String) As String
         Dim bytHash() As Byte
         Dim oSHA1 As New System.Security.Cryptography.SHA1CryptoServiceProvider()
-        Dim oASCII As New System.Text.ASCIIEncoding()
+        Dim oUTF8 As New System.Text.UTF8Encoding()
         Dim oSB As New System.Text.StringBuilder()
 
         Try
-            oSHA1.ComputeHash(oASCII.GetBytes(sText))
+            oSHA1.ComputeHash(oUTF8.GetBytes(sText))
             bytHash = oSHA1.Hash
 
             For Each bytHex As Byte In bytHash
-                oSB.Append(String.Format("{0:X1}", bytHex))
+                oSB.Append(String.Format("{0:X2}", bytHex))
 
             Next
 

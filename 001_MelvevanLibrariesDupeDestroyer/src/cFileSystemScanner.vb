@@ -45,6 +45,9 @@ Public Class cFileSystemScanner
 
         Dim iwc As New WaitCallback(AddressOf InitialScanForFiles)
         m_mreWait = New ManualResetEventSlim(False)
+        ' A new signalled event is made for each scan before it is queued, so a scan always
+        ' starts unpaused and a Suspend right after Start holds. Suspend and Resume act on it.
+        m_mreControl = New ManualResetEventSlim(True)
         ' The scan runs on a thread pool thread, so every event is raised on that thread. Windows
         ' Forms handlers must marshal to the UI thread themselves.
         ThreadPool.QueueUserWorkItem(iwc, lstScanRoots)
@@ -58,6 +61,7 @@ Public Class cFileSystemScanner
         Dim lstRoots As New List(Of String)
         lstRoots.Add(sScanRoot)
         m_mreWait = New ManualResetEventSlim(False)
+        m_mreControl = New ManualResetEventSlim(True)
         ThreadPool.QueueUserWorkItem(iwc, lstRoots)
 
         If bWait Then m_mreWait.Wait()
@@ -70,10 +74,6 @@ Public Class cFileSystemScanner
 
         'reset abort.
         m_bAbort = False
-
-        ' A new signalled event is made for each scan, so a scan always starts unpaused. Suspend
-        ' and Resume act on this event.
-        m_mreControl = New ManualResetEventSlim(True)
 
         RaiseEvent ScanStart(m_bAbort)
 

@@ -534,7 +534,7 @@ Partial Class frmCleaner
         '
         Me.picMove.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.picMove.Image = My.Resources.Resources.FILECOPY_16
+        Me.picMove.Image = My.Resources.Resources.FILEMOVE_00
         Me.picMove.InitialImage = My.Resources.Resources.FILEMOVE_00
         Me.picMove.Location = New System.Drawing.Point(9, 36)
         Me.picMove.Name = "picMove"

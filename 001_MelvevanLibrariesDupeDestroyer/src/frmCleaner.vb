@@ -294,14 +294,14 @@ Public Class frmCleaner
                 ' This is a temp type folder
                 m_oUnwantedManager.Add(cUnwantedManager.eUnwantedFileType.eunftTemporaryFiles, oFI)
                 UpdateStatus()
-            ElseIf sFileName Like "*.log" Or sFileName Like "*.lo_" Then
+            ElseIf LCase(sFileName) Like "*.log" Or LCase(sFileName) Like "*.lo_" Then
                 ' The log files
                 m_oUnwantedManager.Add(cUnwantedManager.eUnwantedFileType.eunftLogFiles, oFI)
                 UpdateStatus()
             ElseIf oFI.Length = 0 Then
                 m_oUnwantedManager.Add(cUnwantedManager.eUnwantedFileType.eunftZeroByteFiles, oFI)
                 UpdateStatus()
-            ElseIf sFileName Like "*.bak" Or sFileName Like "*.old" Then
+            ElseIf LCase(sFileName) Like "*.bak" Or LCase(sFileName) Like "*.old" Then
                 ' The backup files
                 m_oUnwantedManager.Add(cUnwantedManager.eUnwantedFileType.eunftBackups, oFI)
                 UpdateStatus()

@@ -823,7 +823,13 @@ Public Class frmDupFiles
     End Sub
 
     Private Sub lnkQPath_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkQPath.LinkClicked
-        System.Diagnostics.Process.Start(lnkQPath.Text)
+        Try
+            ' The folder is made on first use, so it opens before any quarantine run.
+            System.IO.Directory.CreateDirectory(lnkQPath.Text)
+            System.Diagnostics.Process.Start(lnkQPath.Text)
+        Catch ex As Exception
+            MsgBox("There was an error whilst trying to open this folder. See details below." & vbCrLf & vbCrLf & ex.Message, MsgBoxStyle.Exclamation Or MsgBoxStyle.OkOnly, "Error")
+        End Try
     End Sub
 
     Private Sub m_oSearcher_FilterTest(ByVal oFI As System.IO.FileInfo, ByRef bIsMatch As Boolean) Handles m_oSearcher.FilterTest
