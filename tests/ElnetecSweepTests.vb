@@ -215,6 +215,8 @@ Public Class ElnetecSweepTests
 
         ' Source folders apart only in letters outside ASCII get their own hash folders.
         Assert.NotEqual(oSweeper.GetSHA1Hash("/src/é"), oSweeper.GetSHA1Hash("/src/ü"))
+        ' A provider given no sweep info object reports the fatal error rather than throwing.
+        Assert.False(New cFileSystemProvider(sDestination, Nothing, New SweepData.SweepFilesDataTable, oSchedule, oProject).ProcessFiles())
     End Sub
 
     <Fact>

@@ -143,7 +143,7 @@ Namespace Processing
                 RaiseEvent StatusFeedback(Me.m_sActivityVerb)
 
                 ' If either is missing, the exception thrown below goes to the same catch and
-                ' counts as a fatal error.
+                ' is reported as a fatal error.
                 If Not IsNothing(Me.m_dtSweepFiles) AndAlso Not IsNothing(Me.m_stSweepInfo) Then
 
                     Me.InternalPerformPreProcessingActions()
