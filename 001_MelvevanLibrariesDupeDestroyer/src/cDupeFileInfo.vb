@@ -76,28 +76,28 @@ Public Class cDupeFileInfo
 
     Public ReadOnly Property Name() As String
         Get
-            Return CStr(m_sName)
+            Return m_sName
 
         End Get
     End Property
 
     Public ReadOnly Property Path() As String
         Get
-            Return CStr(m_sPath)
+            Return m_sPath
 
         End Get
     End Property
 
     Public ReadOnly Property FullName() As String
         Get
-            Return CStr(m_sFullName)
+            Return m_sFullName
 
         End Get
     End Property
 
     Public ReadOnly Property Size() As Long
         Get
-            Return CLng(m_lSize)
+            Return m_lSize
 
         End Get
     End Property
@@ -119,7 +119,7 @@ Public Class cDupeFileInfo
         End Get
     End Property
 
-    Public ReadOnly Property __Icon() As System.Drawing.Image
+    Public ReadOnly Property Icon() As System.Drawing.Image
         Get
             'Get the file icon if we haven't already
             If IsNothing(m_icoIcon) Then
@@ -136,7 +136,7 @@ Public Class cDupeFileInfo
 
             ' A file whose icon could not be had shows none.
             If IsNothing(m_icoIcon) Then Return Nothing
-            Return CType(m_icoIcon.ToBitmap, Drawing.Bitmap)
+            Return m_icoIcon.ToBitmap
 
         End Get
 
@@ -175,7 +175,7 @@ Public Class cDupeFileInfo
 
     Public ReadOnly Property DuplicateSize() As Long
         Get
-            Return CLng(m_lDuplicateSize)
+            Return m_lDuplicateSize
 
         End Get
     End Property
@@ -189,7 +189,7 @@ Public Class cDupeFileInfo
 
     Public Property Selected() As Boolean
         Get
-            Return CBool(m_bSelected)
+            Return m_bSelected
 
         End Get
         Set(ByVal value As Boolean)

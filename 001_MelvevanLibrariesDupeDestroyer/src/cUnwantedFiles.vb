@@ -68,21 +68,21 @@ Public Class cUnwantedFiles
 
     Public ReadOnly Property Size() As Long
         Get
-            Return CLng(m_lSize)
+            Return m_lSize
 
         End Get
     End Property
 
     Public ReadOnly Property Color() As Color
         Get
-            Return CType(m_colColor, Color)
+            Return m_colColor
 
         End Get
     End Property
 
     Public ReadOnly Property DisplayText() As String
         Get
-            Return CStr(m_sDisplayText)
+            Return m_sDisplayText
 
         End Get
     End Property

@@ -108,14 +108,14 @@ Public Class cUnwantedManager
 
     Public ReadOnly Property TotalUnwantedFiles() As Long
         Get
-            Return CLng(m_lTotalUnwantedFiles)
+            Return m_lTotalUnwantedFiles
 
         End Get
     End Property
 
     Public ReadOnly Property TotalUnwantedSize() As Long
         Get
-            Return CLng(m_lTotalUnwantedSize)
+            Return m_lTotalUnwantedSize
 
         End Get
     End Property

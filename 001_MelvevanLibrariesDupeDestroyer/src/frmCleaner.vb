@@ -249,7 +249,7 @@ Public Class frmCleaner
 
         oDrives = DriveInfo.GetDrives()
         For i = 0 To oDrives.Length - 1
-            oDrive = CType(oDrives.GetValue(i), DriveInfo)
+            oDrive = oDrives(i)
             If oDrive.IsReady Then
                 oLVI = lvDrives.Items.Add(oDrive.Name)
                 oLVI.SubItems.Add(ReduceBytes(oDrive.TotalSize))
@@ -372,7 +372,7 @@ Public Class frmCleaner
         SetNextState()
     End Sub
 
-    Private Sub btnLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShowLog.Click
+    Private Sub btnShowLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShowLog.Click
         ' A modeless form shown with Show is disposed when the user closes it, so a new instance
         ' is needed to show the log again.
         If m_ofrmMessages.IsDisposed Then
@@ -414,16 +414,16 @@ Public Class frmCleaner
     ''' slices are half transparent.
     ''' </summary>
     Private Sub BuildPie(ByVal oDrive As System.IO.DriveInfo)
-        Dim singles(1) As Decimal
+        Dim sizes(1) As Decimal
         Dim dispOffs(1) As Single
         Dim names(1) As String
         Dim toolTips(1) As String
         Dim colors(1) As Color
 
-        singles(0) = CDec(oDrive.TotalSize - oDrive.TotalFreeSpace)
-        singles(1) = CDec(oDrive.TotalFreeSpace)
-        toolTips(0) = ReduceBytes(CLng(oDrive.TotalSize) - CLng(oDrive.TotalFreeSpace))
-        toolTips(1) = ReduceBytes(CLng(oDrive.TotalFreeSpace))
+        sizes(0) = CDec(oDrive.TotalSize - oDrive.TotalFreeSpace)
+        sizes(1) = CDec(oDrive.TotalFreeSpace)
+        toolTips(0) = ReduceBytes(oDrive.TotalSize - oDrive.TotalFreeSpace)
+        toolTips(1) = ReduceBytes(oDrive.TotalFreeSpace)
         names(0) = toolTips(0) & " Used"
         names(1) = toolTips(1) & " Free"
         colors(0) = Color.FromArgb(122, 200, 0, 0)
@@ -432,14 +432,14 @@ Public Class frmCleaner
         dispOffs(1) = 0.2F
         PieChart.Texts = names
         PieChart.ToolTips = toolTips
-        PieChart.Values = singles
+        PieChart.Values = sizes
         PieChart.Colors = colors
         PieChart.SliceRelativeDisplacements = dispOffs
     End Sub
 
     Private Sub BuildScanPie()
-        Dim singles() As Decimal
-        Dim usingle() As Decimal
+        Dim counts() As Decimal
+        Dim sizes() As Decimal
         Dim names() As String
         Dim usedTexts() As String
         Dim colors() As Color
@@ -451,8 +451,8 @@ Public Class frmCleaner
         ' One slice per category, in the manager's order. With no categories the arrays are empty.
         ' ScanPie plots file counts and PieWasted plots byte sizes.
         ubound = m_oUnwantedManager.UnwantedFileTypes.Count - 1
-        ReDim singles(ubound)
-        ReDim usingle(ubound)
+        ReDim counts(ubound)
+        ReDim sizes(ubound)
         ReDim names(ubound)
         ReDim usedTexts(ubound)
         ReDim colors(ubound)
@@ -460,8 +460,8 @@ Public Class frmCleaner
 
         i = 0
         For Each oUFB In m_oUnwantedManager.UnwantedFileTypes
-            singles(i) = CDec(oUFB.Count)
-            usingle(i) = CDec(oUFB.Size)
+            counts(i) = CDec(oUFB.Count)
+            sizes(i) = CDec(oUFB.Size)
             names(i) = oUFB.FormattedCount
             usedTexts(i) = oUFB.FormattedSize
             toolTips(i) = oUFB.DisplayText
@@ -470,12 +470,12 @@ Public Class frmCleaner
         Next
 
         ScanPie.Texts = names
-        ScanPie.Values = singles
+        ScanPie.Values = counts
         ScanPie.Colors = colors
         ScanPie.ToolTips = toolTips
 
         PieWasted.Texts = usedTexts
-        PieWasted.Values = usingle
+        PieWasted.Values = sizes
         ' Both pies share one colour array, so each category has the same colour in each pie.
         PieWasted.Colors = colors
         PieWasted.ToolTips = toolTips

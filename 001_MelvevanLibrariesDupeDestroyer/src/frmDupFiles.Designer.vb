@@ -677,7 +677,7 @@ Partial Class frmDupFiles
         '
         'niIcon
         '
-        Me.niIcon.DataPropertyName = "__Icon"
+        Me.niIcon.DataPropertyName = "Icon"
         Me.niIcon.LeftMargin = 1
         Me.niIcon.ParentColumn = Me.tcName
         Me.niIcon.ScaleMode = Aga.Controls.Tree.ImageScaleMode.Clip

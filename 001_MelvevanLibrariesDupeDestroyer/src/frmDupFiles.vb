@@ -391,8 +391,8 @@ Public Class frmDupFiles
     End Function
 
     Private Sub ProcessFiles(ByVal bQuarantine As Boolean, ByVal bCopy As Boolean, ByVal sPath As String)
-        Dim iFILE_IDX As Integer
-        Dim iDUP_IDX As Integer
+        Dim iFileIndex As Integer
+        Dim iDupIndex As Integer
         Dim oFile As cDupeFileInfo
         Dim oCurrentFile As cDupeFileInfo
 
@@ -436,19 +436,19 @@ Public Class frmDupFiles
                 ProcessFile(oCurrentFile, bCopy, sPath, chkKeepPaths.Checked Or bQuarantine)
 
                 '-- Process the duplicates
-                For iDUP_IDX = 0 To oCurrentFile.DuplicateCount - 1
+                For iDupIndex = 0 To oCurrentFile.DuplicateCount - 1
 
                     If m_bAbort Then
                         Exit For
                     End If
 
-                    oFile = oCurrentFile.GetDuplicate(iDUP_IDX)
+                    oFile = oCurrentFile.GetDuplicate(iDupIndex)
 
                     ProcessFile(oFile, bCopy, sPath, chkKeepPaths.Checked Or bQuarantine)
                 Next
 
-                iFILE_IDX += 1
-                Me.pbClean.Value = iFILE_IDX
+                iFileIndex += 1
+                Me.pbClean.Value = iFileIndex
 
                 ' DoEvents lets queued UI messages run between originals, so the progress bar
                 ' repaints while files are handled.
@@ -486,10 +486,8 @@ Public Class frmDupFiles
     End Property
 
     Private Sub m_oSearcher_FileFound(ByVal oFI As System.IO.FileInfo, ByVal sSearchPath As String, ByVal sRelativeTo As String, ByRef bAbort As Boolean) Handles m_oSearcher.FileFound
-        Dim oData As Files.CRC32 = New Files.CRC32
         Dim oDupFileInfo As cDupeFileInfo
         Dim sValue As String = ""
-        Dim oRow As DataRow = Nothing
 
         Static AddDelegate As FileFoundDelegate
 
@@ -576,7 +574,7 @@ Public Class frmDupFiles
     Private Sub tsMove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim oFolderPicker As New FolderBrowserDialog
         If oFolderPicker.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-            If 6 = MsgBox("Are you sure you want to Move " & Me.DuplicateFiles & " files to " & oFolderPicker.SelectedPath & " ?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo, "Confirm Move") Then
+            If MsgBoxResult.Yes = MsgBox("Are you sure you want to Move " & Me.DuplicateFiles & " files to " & oFolderPicker.SelectedPath & " ?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo, "Confirm Move") Then
                 ProcessFiles(False, False, oFolderPicker.SelectedPath)
             End If
         End If
@@ -586,7 +584,7 @@ Public Class frmDupFiles
     Private Sub tsCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim oFolderPicker As New FolderBrowserDialog
         If oFolderPicker.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-            If 6 = MsgBox("Are you sure you want to Copy " & Me.DuplicateFiles & " files to " & oFolderPicker.SelectedPath & " ?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo, "Confirm Move") Then
+            If MsgBoxResult.Yes = MsgBox("Are you sure you want to Copy " & Me.DuplicateFiles & " files to " & oFolderPicker.SelectedPath & " ?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo, "Confirm Move") Then
                 ProcessFiles(False, True, oFolderPicker.SelectedPath)
             End If
         End If
@@ -616,7 +614,7 @@ Public Class frmDupFiles
 
     End Sub
 
-    Private Sub chkShowAllFiles_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkShowAllFiles.CheckedChanged
+    Private Sub chkShowAllFiles_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkShowAllFiles.CheckedChanged
         Me.m_oModel.ShowAll = Me.chkShowAllFiles.Checked
         Me.tvaDupes.Model = Nothing
         Me.tvaDupes.Model = m_oModel
@@ -640,7 +638,7 @@ Public Class frmDupFiles
     End Sub
 
 
-    Private Sub optDelete_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optQuarantine.CheckedChanged
+    Private Sub optQuarantine_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optQuarantine.CheckedChanged
         SetUIState_CleanOptions()
     End Sub
 
@@ -648,7 +646,7 @@ Public Class frmDupFiles
         SetUIState_CleanOptions()
     End Sub
 
-    Private Sub RadioButton2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optCopy.CheckedChanged
+    Private Sub optCopy_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optCopy.CheckedChanged
         SetUIState_CleanOptions()
     End Sub
 
@@ -782,7 +780,7 @@ Public Class frmDupFiles
 
     End Sub
 
-    Private Sub btnLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShowLog.Click
+    Private Sub btnShowLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShowLog.Click
 
         ' A form shown modelessly is disposed when the user closes it, so a new one is created
         ' before showing it again.
