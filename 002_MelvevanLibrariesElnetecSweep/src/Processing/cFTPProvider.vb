@@ -29,7 +29,6 @@ Namespace Processing
         ''' reason and returns the default False.
         ''' </summary>
         Protected Overrides Function InternalSaveSweepIndex() As Boolean
-            Dim sSource As String = m_stSweepInfo.Options.BackupSettings.Location
             Dim sTmp As String = My.Computer.FileSystem.GetTempFileName
             Try
                 Dim ftp As New Utilities.FTP.FTPclient(m_oSchedule.RemoteServer, m_oSchedule.UserName, m_oSchedule.Password)

@@ -25,7 +25,7 @@ Namespace Processing
             Dim foundFiles() As String
             Dim foundFolders() As String
             Dim lCount As Integer
-            Dim iFile As IO.FileInfo
+            Dim oFile As IO.FileInfo
             Try
                 If Abort = False Then
                     Try
@@ -36,13 +36,13 @@ Namespace Processing
 
                             If Abort = True Then Exit For
                             Try
-                                iFile = New IO.FileInfo(foundFiles(lCount))
-                                RaiseSetCurrentFile(sPath, iFile.Name, iFile.Length)
-                                If (FileNotInSweep(iFile.FullName)) Then
+                                oFile = New IO.FileInfo(foundFiles(lCount))
+                                RaiseSetCurrentFile(sPath, oFile.Name, oFile.Length)
+                                If (FileNotInSweep(oFile.FullName)) Then
                                     ' Clears read-only and other attributes so the delete is not
                                     ' refused.
-                                    iFile.Attributes = IO.FileAttributes.Normal
-                                    If SafeDelete(iFile) = True Then iDeletedItems += 1
+                                    oFile.Attributes = IO.FileAttributes.Normal
+                                    If SafeDelete(oFile) = True Then iDeletedItems += 1
                                 End If
                             Catch ex As Exception
                                 GenericDebug.ErrorFeedback(ex.Message)
@@ -82,11 +82,11 @@ Namespace Processing
         End Function
 
         Private Function SafeDelete(ByVal sFolder As String) As Boolean
-            Dim oFI As New System.IO.DirectoryInfo(sFolder)
+            Dim oDI As New System.IO.DirectoryInfo(sFolder)
             Try
                 ' A folder that still holds anything is left in place without a warning.
-                If oFI.GetFileSystemInfos.Length = 0 Then
-                    oFI.Delete()
+                If oDI.GetFileSystemInfos.Length = 0 Then
+                    oDI.Delete()
                     Return True
                 End If
             Catch ex As Exception

@@ -48,14 +48,12 @@ Namespace Processing
                         sToken = sSearch.Substring(iPos, iNext - iPos + 1)
                         Select Case sToken
                             Case Else
-                                Dim sWork As String
-                                Dim sEnumVal As SpecialFolder
-                                sWork = sToken
-                                sEnv = sWork.Replace("%", "")
-                                sEnumVal = CInt([Enum].Parse(GetType(SpecialFolder), sEnv))
+                                Dim eSpecialFolder As SpecialFolder
+                                sEnv = sToken.Replace("%", "")
+                                eSpecialFolder = [Enum].Parse(GetType(SpecialFolder), sEnv)
                                 ' Replace covers every occurrence, so a repeated token is expanded
                                 ' in one step.
-                                sSearch = sSearch.Replace(sToken, GetFolderPath(sEnumVal))
+                                sSearch = sSearch.Replace(sToken, GetFolderPath(eSpecialFolder))
                         End Select
                     End If
                     iPos = sSearch.IndexOf("%")

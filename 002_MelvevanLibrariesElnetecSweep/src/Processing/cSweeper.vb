@@ -342,7 +342,7 @@ Partial Public Class cSweeper
 
             ' The text is split on carriage returns only. Trim removes the line feed left at the
             ' start of each following piece.
-            For Each sData As String In sCompletionStatus.Split(CChar(Chr(13)))
+            For Each sData As String In sCompletionStatus.Split(ControlChars.Cr)
                 GenericDebug.InfoFeedback(sData.Trim)
             Next
         Catch ex As Exception
@@ -727,8 +727,6 @@ Partial Public Class cSweeper
     End Function
 
     Private Function GetMultiStringAsBinaryString(ByVal oData As Object) As String
-        Dim sResult As String = ""
-
         Dim enc As New System.Text.UnicodeEncoding()
         Dim asData() As String
         Dim sString As String
@@ -736,26 +734,17 @@ Partial Public Class cSweeper
         ' Each entry ends with a null and the list with one more, encoded as UTF-16LE.
         asData = CType(oData, System.String())
         sString = If(asData.Length = 0, "", Join(asData, vbNullChar) & vbNullChar) & vbNullChar
-        sResult = GetBytesString(enc.GetBytes(sString))
-        Return sResult
+        Return GetBytesString(enc.GetBytes(sString))
     End Function
 
     Private Function GetStringAsBinaryString(ByVal oData As Object) As String
-        Dim sResult As String = ""
         Dim enc As New System.Text.UnicodeEncoding()
-        Dim sString As String
 
-        sString = CType(oData, String)
-        sResult = GetBytesString(enc.GetBytes(sString))
-        Return sResult
+        Return GetBytesString(enc.GetBytes(CType(oData, String)))
     End Function
 
     Private Function GetBinaryAsString(ByVal oData As Object) As String
-        Dim aData() As Byte
-        Dim sResult As String
-        aData = CType(oData, Byte())
-        sResult = GetBytesString(aData)
-        Return sResult
+        Return GetBytesString(CType(oData, Byte()))
     End Function
 
     Private Function SweepFiles() As Boolean

@@ -132,12 +132,10 @@ Namespace Reporting
         Public Shared Function CreateReport(ByVal sHTMLFilename As String, ByVal sXML As String) As Boolean
             Dim bResult As Boolean
             Dim swHTML As System.IO.StreamWriter = Nothing
-            Dim srXML As System.IO.StreamReader = Nothing
             Dim srXSL As System.IO.StreamReader = Nothing
             Dim xrSource As System.Xml.XmlTextReader = Nothing
             Dim xrTransform As System.Xml.XmlTextReader
             Dim oXSLT As New System.Xml.Xsl.XslCompiledTransform
-            Dim oAsb As System.Reflection.Assembly = System.Reflection.Assembly.GetCallingAssembly
             Dim sXSLFile As String = My.Application.Info.DirectoryPath & "\SweepReport.xsl"
             '
             Try

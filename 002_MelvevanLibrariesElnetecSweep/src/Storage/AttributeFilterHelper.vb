@@ -66,8 +66,6 @@ Namespace Storage
         Public Shared Function GetAttributeFilters(ByVal bIncluded As Boolean, ByVal oProj As ProjectConfig.ProjectsRow) As System.Data.DataRow()
             ' Returns an empty array when no rows match. Callers cast each element to
             ' AttributeFiltersRow.
-            Dim oResult As ProjectConfig.AttributeFiltersRow = Nothing
-            '
             Return g_dsProjects.AttributeFilters.Select("ProjectName = '" & oProj.ProjectName.Replace("'", "''") & _
                         "' AND Included = " & CStr(bIncluded))
         End Function

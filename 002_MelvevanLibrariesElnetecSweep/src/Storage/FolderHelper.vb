@@ -124,14 +124,14 @@ Namespace Storage
         Public Shared Function GetExcludedFolderNames(ByVal sProjectName As String) As ArrayList
             ' Returns an empty list when the project has no exclusions. Select skips rows already
             ' marked Deleted.
-            Dim a As New ArrayList
+            Dim alFolderNames As New ArrayList
 
             Dim oRow As ProjectConfig.ExcludedFoldersRow
             For Each oRow In g_dsProjects.ExcludedFolders.Select("ProjectName = '" & sProjectName.Replace("'", "''") & "'")
-                a.Add(oRow.Path)
+                alFolderNames.Add(oRow.Path)
             Next
 
-            Return a
+            Return alFolderNames
         End Function
 
         ''' <summary>

@@ -134,10 +134,10 @@ Public Class RegistryHelper
 
         ' Select returns a separate array, so deleting rows inside the loop does not disturb the
         ' iteration.
-        Dim cotRows() As DataRow = g_dsProjects.RegistryKeys.Select("ProjectName = '" & Replace(oProj.ProjectName, "'", "''") & "' AND BackupGroup = '" & Replace(sBackupGroup, "'", "''") & "'")
+        Dim drRows() As DataRow = g_dsProjects.RegistryKeys.Select("ProjectName = '" & Replace(oProj.ProjectName, "'", "''") & "' AND BackupGroup = '" & Replace(sBackupGroup, "'", "''") & "'")
         Dim oRow As DataRow
 
-        For Each oRow In cotRows
+        For Each oRow In drRows
             oRow.Delete()
         Next
 
@@ -154,10 +154,10 @@ Public Class RegistryHelper
     ''' </param>
     Public Shared Sub RemoveKeysByKey(ByVal sKey As String, ByVal oProj As ProjectConfig.ProjectsRow)
 
-        Dim cotRows() As DataRow = g_dsProjects.RegistryKeys.Select("ProjectName = '" & Replace(oProj.ProjectName, "'", "''") & "' AND Key = '" & Replace(sKey, "'", "''") & "'")
+        Dim drRows() As DataRow = g_dsProjects.RegistryKeys.Select("ProjectName = '" & Replace(oProj.ProjectName, "'", "''") & "' AND Key = '" & Replace(sKey, "'", "''") & "'")
         Dim oRow As DataRow
 
-        For Each oRow In cotRows
+        For Each oRow In drRows
             oRow.Delete()
         Next
 

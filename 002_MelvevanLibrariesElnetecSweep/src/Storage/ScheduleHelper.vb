@@ -114,7 +114,7 @@ Public Class ScheduleHelper
 
 		Dim oTaskSchedule As Task = Nothing
 		Dim sArgumentTemplate As String = """{0}"" ""{1}"""
-		Dim iNum As New Random()
+		Dim oRandom As New Random()
 
 		Try
 			Dim oTaskScheduler As New TaskScheduler()
@@ -128,7 +128,7 @@ Public Class ScheduleHelper
 			Dim sName As String
 			If IsNothing(oTaskSchedule) Then
 				' Create Name for new Task
-				sName = oProj.ProjectName & "-" & sDescription & "-" & iNum.Next(100, 999)
+				sName = oProj.ProjectName & "-" & sDescription & "-" & oRandom.Next(100, 999)
 				' Backslash, slash, pipe, colon, asterisk, question mark, quote and angle
 				' brackets are not valid in Windows file names, so they are replaced with spaces.
 				sName = sName.Replace("\", " ")

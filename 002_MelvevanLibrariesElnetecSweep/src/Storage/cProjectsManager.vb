@@ -95,14 +95,7 @@ Public Class cProjectsManager
     Private Function GetOldFileName() As String
 
         ' Generate path to projects file
-        Dim sFile As String
-        Dim sFileName As String
-        Dim sAppPath As String
-        sAppPath = My.Application.Info.DirectoryPath
-        sFile = "projects.xml"
-        sFileName = Path.Combine(sAppPath, sFile)
-
-        Return sFileName
+        Return Path.Combine(My.Application.Info.DirectoryPath, "projects.xml")
     End Function
 
     ''' <summary>
@@ -110,7 +103,6 @@ Public Class cProjectsManager
     ''' </summary>
     Private Function GetFileName() As String
         Dim sPath As String
-        Dim sFile As String = ""
 
         ' Get Application data folder
         sPath = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
@@ -123,11 +115,8 @@ Public Class cProjectsManager
         ' Add the application folder
         sPath = Path.Combine(sPath, "ElnetecSweep")
 
-        sFile = "projects.xml"
-
         ' Get path
-        sFile = Path.Combine(sPath, sFile)
-        Return sFile
+        Return Path.Combine(sPath, "projects.xml")
     End Function
 
     Public Sub LoadProjects()
@@ -158,7 +147,6 @@ Public Class cProjectsManager
             If oProject.IsSendEmailsNull = True Then oProject.SendEmails = True
             If oProject.IsSecondaryEmailNull = True Then oProject.SecondaryEmail = ""
             If oProject.IsFromAddressNull = True Then oProject.FromAddress = ""
-            If oProject.IsSecondaryEmailNull = True Then oProject.SecondaryEmail = ""
             ' A missing mail port defaults to 25.
             If oProject.IsMailPortNull = True Then oProject.MailPort = 25
             If oProject.IsSMTPServerNull = True Then oProject.SMTPServer = ""
