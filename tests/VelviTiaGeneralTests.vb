@@ -58,7 +58,7 @@ Public Class VelviTiaGeneralTests
             Dim oVersion As Control = oAbout.Controls.Find("lblVersion", True).Single()
             Assert.Contains("Build ", oVersion.Text)
             Assert.Contains(" by ", oVersion.Text)
-            DirectCast(oAbout.Controls.Find("Button1", True).Single(), Button).PerformClick()
+            DirectCast(oAbout.Controls.Find("btnClose", True).Single(), Button).PerformClick()
             Application.DoEvents()
             Assert.True(oAbout.IsDisposed)
         End Using

@@ -1,7 +1,7 @@
 Partial Class frmAbout
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnClose As System.Windows.Forms.Button
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents lnkURL As System.Windows.Forms.LinkLabel
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
@@ -28,7 +28,7 @@ Partial Class frmAbout
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmAbout))
         Me.pic = New System.Windows.Forms.PictureBox
-        Me.Button1 = New System.Windows.Forms.Button
+        Me.btnClose = New System.Windows.Forms.Button
         Me.Label1 = New System.Windows.Forms.Label
         Me.lnkURL = New System.Windows.Forms.LinkLabel
         Me.Panel1 = New System.Windows.Forms.Panel
@@ -47,17 +47,17 @@ Partial Class frmAbout
         Me.pic.TabIndex = 10
         Me.pic.TabStop = False
         '
-        'Button1
+        'btnClose
         '
-        Me.Button1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.Button1.BackColor = System.Drawing.SystemColors.Control
-        Me.Button1.DialogResult = System.Windows.Forms.DialogResult.OK
-        Me.Button1.Location = New System.Drawing.Point(327, 74)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(75, 23)
-        Me.Button1.TabIndex = 11
-        Me.Button1.Text = "&Close"
-        Me.Button1.UseVisualStyleBackColor = False
+        Me.btnClose.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnClose.BackColor = System.Drawing.SystemColors.Control
+        Me.btnClose.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.btnClose.Location = New System.Drawing.Point(327, 74)
+        Me.btnClose.Name = "btnClose"
+        Me.btnClose.Size = New System.Drawing.Size(75, 23)
+        Me.btnClose.TabIndex = 11
+        Me.btnClose.Text = "&Close"
+        Me.btnClose.UseVisualStyleBackColor = False
         '
         'Label1
         '
@@ -90,7 +90,7 @@ Partial Class frmAbout
         '
         Me.Panel1.BackColor = System.Drawing.Color.LightSteelBlue
         Me.Panel1.Controls.Add(Me.Label1)
-        Me.Panel1.Controls.Add(Me.Button1)
+        Me.Panel1.Controls.Add(Me.btnClose)
         Me.Panel1.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.Panel1.Location = New System.Drawing.Point(0, 196)
         Me.Panel1.Name = "Panel1"

@@ -1,7 +1,7 @@
 Imports System.IO  'for file attributes
 Imports System.Net.Mail
 
-Public Module mGLobals
+Public Module mGlobals
     ''' <summary>
     ''' Returns True with "Mail sent" only when Send completes; any exception leaves the result
     ''' False and puts a readable report in sResult.

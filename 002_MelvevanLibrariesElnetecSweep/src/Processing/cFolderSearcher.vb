@@ -1,5 +1,5 @@
 Imports Melvevan.Libraries.VelviTia.ErrorHandling
-Imports Melvevan.Libraries.VelviTia.General.mGLobals
+Imports Melvevan.Libraries.VelviTia.General.mGlobals
 
 Namespace Processing
     ''' <summary>

@@ -142,7 +142,7 @@ Namespace Processing
             End If
 
             If IsNothing(sTmp) = True Then sTmp = ""
-            sTmp = VelviTia.General.mGLobals.QualifyPath(sTmp)
+            sTmp = VelviTia.General.mGlobals.QualifyPath(sTmp)
 
             If sBasePath <> "" Then
                 sTmp = System.IO.Path.Combine(sBasePath, sTmp)

@@ -369,7 +369,7 @@ Partial Public Class cSweeper
                 ' Tokens in the stored path are expanded and the result is qualified. The expanded
                 ' path is scanned, and the stored path is passed alongside it.
                 sPath = cPathCreator.ParseTokenPath(oIncl.Path)
-                sPath = Melvevan.Libraries.VelviTia.General.mGLobals.QualifyPath(sPath)
+                sPath = Melvevan.Libraries.VelviTia.General.mGlobals.QualifyPath(sPath)
                 m_oFolderSearcher.ScanFolder(sPath, oIncl.Path, oIncl.BackupGroup, True)
             Next
             GenericDebug.InfoFeedback("Scanning Included Folders has completed.")
@@ -1101,12 +1101,12 @@ Partial Public Class cSweeper
         ' A search-only run just lists the file. A backup run adds a row describing source and
         ' destination for the provider.
         If IsNothing(m_oSchedule) Then
-            RaiseEvent AddListItem(oFI, Melvevan.Libraries.VelviTia.General.mGLobals.QualifyPath(oFI.DirectoryName))
+            RaiseEvent AddListItem(oFI, Melvevan.Libraries.VelviTia.General.mGlobals.QualifyPath(oFI.DirectoryName))
         Else
             Dim oRow As SweepData.SweepFilesRow = m_dtSweepFiles.NewSweepFilesRow
             With oRow
                 .File = oFI.Name
-                .Path = Melvevan.Libraries.VelviTia.General.mGLobals.QualifyPath(oFI.DirectoryName)
+                .Path = Melvevan.Libraries.VelviTia.General.mGlobals.QualifyPath(oFI.DirectoryName)
                 .FullFileName = oFI.FullName
                 .FileSize = oFI.Length
                 .LastWriteTime = oFI.LastWriteTime

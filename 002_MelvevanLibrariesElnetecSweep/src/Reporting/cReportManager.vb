@@ -45,7 +45,7 @@ Namespace Reporting
 
                         sBody = GetReportText()
 
-                        bResult = Melvevan.Libraries.VelviTia.General.mGLobals.SendEmail(sBody, _
+                        bResult = Melvevan.Libraries.VelviTia.General.mGlobals.SendEmail(sBody, _
                                     sReportFileName, sPrimaryEmail, sSecondaryEmail, _
                                     oProject.FromAddress, sSubject, _
                                     oProject.SMTPServer, oProject.MailPort, _

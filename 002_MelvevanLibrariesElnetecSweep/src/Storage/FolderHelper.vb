@@ -1,6 +1,6 @@
 Option Strict On
 Option Explicit On 
-Imports Melvevan.Libraries.VelviTia.General.mGLobals
+Imports Melvevan.Libraries.VelviTia.General.mGlobals
 
 Namespace Storage
     ''' <summary>
